@@ -1,0 +1,172 @@
+''' <summary>
+''' Helpers for dates, percentages and the Excel export.
+''' </summary>
+Public Class cSAArrows
+
+
+    ''' <summary>
+    ''' An empty date gives today with the time set to midnight. Any other text is parsed with the
+    ''' current culture and throws if it cannot be read.
+    ''' </summary>
+    Public Shared Function getArrowsDate(Optional ByVal sDate As String = "", Optional ByVal sFormat As String = "") As String
+
+        Dim str1 As String
+        Dim date1 As Date
+        Dim date2 As Date
+
+        str1 = ""
+
+        If String.IsNullOrEmpty(sFormat) Then
+            ' In a custom format the slash means the culture's date separator, so the output may
+            ' not contain literal slashes.
+            sFormat = "MM/dd/yyyy"
+        End If
+
+        If String.IsNullOrEmpty(sDate) Then
+            date2 = Now
+            date1 = date2.Date
+            str1 = date1.ToString(sFormat)
+        Else
+            date1 = Convert.ToDateTime(sDate)
+            str1 = date1.ToString(sFormat)
+        End If
+
+        getArrowsDate = str1
+
+    End Function
+
+     ''' <summary>
+     ''' Shows two decimals with group separators and adds a percent sign without scaling. 1234.5
+     ''' gives "1,234.50%", -0.5 gives "-0.50%" and 0.05 gives "0.05%".
+     ''' </summary>
+     Public Shared Function fixPCT(ByVal decAmount As Decimal) As String
+        fixPCT = Convert.ToDecimal(decAmount).ToString("#,#0.00;-#,#0.00") & "%"
+    End Function
+
+
+    ''' <summary>
+    ''' Opens a new, visible Excel workbook. Headers go in row 1 and items start in row 2, each row
+    ''' coloured from its item. Excel is left open, and the return value is always empty.
+    ''' </summary>
+    Public Shared Function ExportListViewToExcel(ByVal MyListView As ListView) As String
+
+        Dim xApp As New Excel.ApplicationClass
+        Dim level As Int16
+        Dim iCount As Int16
+
+        Dim ccc As Integer
+        Dim Row As Int16
+        Dim bookNew As Boolean
+        Dim colorCodeBG As Boolean
+        Dim sFirstLetter As String
+        Dim colorCodeFG As Boolean
+        Dim vals As New System.Collections.Hashtable
+        Dim li As ListViewItem
+        Dim sBGColor, sFGColor As String
+        Dim ie As Exception
+
+        level = 1
+        bookNew = True
+        colorCodeFG = True
+
+        xApp.Visible = True
+        xApp.Workbooks.Add()
+        xApp.Worksheets(1).Select()
+        xApp.Sheets(1).Name = "المحفظه"
+        For Row = 0 To MyListView.Columns.Count - 1
+            ' Indexes above 254 are refused, so at most 255 columns are written.
+            If Row > 254 Then
+                MsgBox("Too many Colums added")
+                Exit For
+            Else
+                ' Splits the index into a letter (Row mod 26) and a prefix count (Row \ 26). Row
+                ' 27 gives "ab" and Row 254 gives "iu". Excel accepts lowercase addresses.
+                ccc = Row
+                iCount = 0
+                While ccc > 25
+                    ccc = ccc - 26
+                    iCount = iCount + 1
+                End While
+                sFirstLetter = Chr(97 + ccc)
+                If iCount > 0 Then
+                    sFirstLetter = Chr(96 + iCount) & sFirstLetter
+                End If
+                xApp.Range(sFirstLetter & 1).Value = MyListView.Columns(Row).Text
+                xApp.Range(sFirstLetter & 1).Font.Name = MyListView.Font.Name
+                xApp.Range(sFirstLetter & 1).Font.Size = MyListView.Font.Size
+            End If
+        Next
+        ' This row counter is Int16, so a list with 32766 or more items overflows it.
+        Dim irow As Int16
+        irow = 2
+        For Each li In MyListView.Items
+
+            ' SubItems(0) is the item's own text, so the item text fills the first column.
+            For Row = 0 To li.SubItems.Count - 1
+                If Row > 254 Then
+                    MsgBox("Too many Colums added")
+                    Exit For
+                Else
+                    ccc = Row
+                    iCount = 0
+                    While ccc > 25
+                        ccc = ccc - 26
+                        iCount = iCount + 1
+                    End While
+                    sFirstLetter = Chr(97 + ccc)
+                    If iCount > 0 Then
+                        sFirstLetter = Chr(96 + iCount) & sFirstLetter
+                    End If
+                    xApp.Range(sFirstLetter & CStr(irow)).Value = li.SubItems(Row).Text
+                    xApp.Range(sFirstLetter & CStr(irow)).Font.Name = li.Font.Name
+                    xApp.Range(sFirstLetter & CStr(irow)).Font.Size = li.Font.Size
+                    colorCodeFG = False
+                    bookNew = False
+                    Try
+                        ' Each distinct colour, keyed by its ToString text, gets one slot in the
+                        ' workbook palette. A missing key returns Nothing, so an empty string
+                        ' marks a colour not yet registered.
+                        sBGColor = Convert.ToString(vals.Item(li.BackColor.ToString))
+                        If sBGColor = "" Then
+                            bookNew = True
+                        End If
+
+                        sFGColor = Convert.ToString(vals.Item(li.ForeColor.ToString))
+                        If sFGColor = "" Then
+                            colorCodeFG = True
+                        End If
+                    Catch ie
+                        colorCodeFG = False
+                        bookNew = False
+                    End Try
+                    ' Only palette slots 1 to 39 are handed out. An opaque white background
+                    ' (ToArgb -1) registers neither colour.
+                    If level < 40 And (colorCodeFG Or bookNew) And li.BackColor.ToArgb <> -1 Then
+                        If bookNew = True Then
+                            vals.Add(li.BackColor.ToString, level)
+                            xApp.Workbooks(1).Colors(level) = RGB(li.BackColor.R, li.BackColor.G, li.BackColor.B)
+                            level = level + 1
+                        End If
+                        If colorCodeFG = True Then
+                            vals.Add(li.ForeColor.ToString, level)
+                            xApp.Workbooks(1).Colors(level) = RGB(li.ForeColor.R, li.ForeColor.G, li.ForeColor.B)
+                            level = level + 1
+                        End If
+                    End If
+                    ' The row colours are set on the whole row once for every subitem. The palette
+                    ' entries must be added before this lookup.
+                    xApp.Rows(CStr(irow) & ":" & CStr(irow)).select()
+                    xApp.Selection.Interior.ColorIndex = vals.Item(li.BackColor.ToString)
+                    xApp.Selection.Font.ColorIndex = vals.Item(li.ForeColor.ToString)
+                End If
+            Next
+            irow = irow + 1
+        Next
+        ' Column widths are fitted only after every value has been written.
+        xApp.Cells.Select()
+        xApp.Cells.EntireColumn.AutoFit()
+        xApp.Cells.range("A1").select()
+        Return ""
+    End Function
+
+End Class
