@@ -249,7 +249,7 @@ Public Class ArrowsOk
         Me.TTReg.UseFading = True
         Me.TTReg.ToolTipIcon = ToolTipIcon.Info
         Me.TTReg.IsBalloon = True
-        Me.TTReg.BackColor = Color.FromArgb(RGB(186, 255, 153))
+        Me.TTReg.BackColor = Color.FromArgb(186, 255, 153)
         Me.TTReg.SetToolTip(Me.lnkRegister, "تسجيل النسخه و بيانات الإيداع في موقع نجمة الشمال")
         Me.TTReg.SetToolTip(Me._keyText, "أدخل رقم الترخيص الذى سوف تحصل عليه بعد التسجيل")
     End Sub

@@ -32,8 +32,11 @@ Public Class GetVolum
         strDriveLetter = strDriveLetter + ":\"
 
         ' If the call fails, ser keeps its initial 0, so "0" is returned.
-        rc = GetVolumeInformation(strDriveLetter, strVolName, CType(strVolName.Capacity, UInteger),
-                                   ser, maxlen, flags, strFileSysName, CType(strFileSysName.Capacity, UInteger))
+        Try
+            rc = GetVolumeInformation(strDriveLetter, strVolName, CType(strVolName.Capacity, UInteger),
+                                       ser, maxlen, flags, strFileSysName, CType(strFileSysName.Capacity, UInteger))
+        Catch ex As EntryPointNotFoundException
+        End Try
 
         ' The serial is returned in decimal, e.g. 0x1234ABCD gives "305441741".
         Return Convert.ToString(ser)

@@ -68,6 +68,8 @@ Public Class db
             errorMsg = errorMsg & ex.Source & vbCrLf & vbCrLf
             errorMsg = errorMsg & ex.StackTrace & vbCrLf & vbCrLf
             errorMsg = errorMsg & strsql
+            bErrorStatus = True
+            myDBError.strError = errorMsg
         Finally
             dbcmd.Dispose()
             dbcnn.Close()
@@ -101,6 +103,8 @@ Public Class db
             errorMsg = errorMsg & ex.Source & vbCrLf & vbCrLf
             errorMsg = errorMsg & ex.StackTrace & vbCrLf & vbCrLf
             errorMsg = errorMsg & strsql
+            bErrorStatus = True
+            myDBError.strError = errorMsg
         Finally
             dbcnn.Close()
         End Try
@@ -133,6 +137,8 @@ Public Class db
             errorMsg = errorMsg & ex.Source & vbCrLf & vbCrLf
             errorMsg = errorMsg & ex.StackTrace & vbCrLf & vbCrLf
             errorMsg = errorMsg & strsql
+            bErrorStatus = True
+            myDBError.strError = errorMsg
         End Try
     End Function
 
@@ -164,6 +170,8 @@ Public Class db
             errorMsg = errorMsg & ex.Source & vbCrLf & vbCrLf
             errorMsg = errorMsg & ex.StackTrace & vbCrLf & vbCrLf
             errorMsg = errorMsg & strsql
+            bErrorStatus = True
+            myDBError.strError = errorMsg
         End Try
     End Function
 
@@ -188,6 +196,8 @@ Public Class db
             errorMsg = errorMsg & ex.Source & vbCrLf & vbCrLf
             errorMsg = errorMsg & ex.StackTrace & vbCrLf & vbCrLf
             errorMsg = errorMsg & strSQL
+            bErrorStatus = True
+            myDBError.strError = errorMsg
         Finally
             dbcmd.Dispose()
             dbcnn.Close()

@@ -37,7 +37,7 @@ Public Class frmBuy
         TTBUY.UseFading = True
         TTBUY.ToolTipIcon = ToolTipIcon.Info
         TTBUY.IsBalloon = True
-        TTBUY.BackColor = Color.FromArgb(RGB(186, 255, 153))
+        TTBUY.BackColor = Color.FromArgb(186, 255, 153)
         TTBUY.SetToolTip(Me.LV_ARROWS, "أنقر بالفأره مرتين لكي تستخدم السعر الموجود في الجدول")
         TTBUY.SetToolTip(Me.txt_rate, "نسبة حساب العموله، بالأمكان ايضاً ادخال مبلغ العموله في هذه الخانه اذا رغبت و سوف يتم حساب العموله على اساس المبلغ الدي تم ادخاله.")
     End Sub

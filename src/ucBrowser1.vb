@@ -4,7 +4,7 @@ Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
 Public Class ucBrowser1
 
-    Private frmParent As New frmArrows
+    Private frmParent As frmArrows
     Private Sub ucBrowser1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The parent form must be a frmArrows, because the status label TS_LBL_MSG is written
         ' through this field.

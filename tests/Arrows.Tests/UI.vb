@@ -1,0 +1,66 @@
+Imports System.IO
+Imports System.Threading
+
+''' <summary>
+''' Runs a test on its own thread, against its own new copy of the database, and answers the modal
+''' dialogs that open meanwhile as a user would: a message box with the next queued answer (OK
+''' when none is queued), a form with the handler the test gave for its type.
+''' </summary>
+Public Class UI
+    Public Shared ReadOnly Messages As New List(Of String)
+    Public Shared ReadOnly Answers As New Queue(Of DialogResult)
+    Public Shared ReadOnly Handlers As New Dictionary(Of Type, Action(Of Form))
+    Private Shared ReadOnly handled As New HashSet(Of Form)
+
+    Public Shared Sub Run(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Messages.Clear() : Answers.Clear() : Handlers.Clear() : handled.Clear()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "arrows-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SAARROWS.sql"), Path.Combine(dir, "SAARROWS.sql"))
+        sbModule.curDB = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(dir, "SAARROWS.SAD") & ";Jet OLEDB:Database Password=x"
+        Dim t As New Thread(Sub()
+                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
+                                AddHandler timer.Tick, AddressOf Answer
+                                timer.Start()
+                                Try
+                                    Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                                timer.Stop()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    f.Dispose()
+                                Next
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+    End Sub
+
+    Private Shared Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible OrElse handled.Contains(f) Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                handled.Add(f)
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                Dim wanted As DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                For Each b As Button In CType(f.GetType().GetField("buttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Button())
+                    If b IsNot Nothing AndAlso b.Text.Replace("&", "") = wanted.ToString() Then b.PerformClick() : Exit For
+                Next
+            ElseIf Handlers.ContainsKey(f.GetType()) Then
+                handled.Add(f)
+                Handlers(f.GetType())(f)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Lets the form's queued events run.</summary>
+    Public Shared Sub Pump()
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+        Next
+    End Sub
+End Class
