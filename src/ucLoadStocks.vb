@@ -1228,7 +1228,7 @@ Public Class ucLoadStocks
                     ' code are parameters.
                     strSQL += CDec(strLast) & ", "
                     strSQL += CDec(strChName) & ","
-                    strSQL += strChRate & ","
+                    strSQL += CDec(strChRate) & ","
                     strSQL += strTrTotal & ","
                     strSQL += strTrAllTot & ","
                     strSQL += CDec(strOpen) & ","

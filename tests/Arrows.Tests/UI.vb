@@ -57,6 +57,42 @@ Public Class UI
         Next
     End Sub
 
+    ''' <summary>
+    ''' The main window through its real licence check: the activation dialog is left with its
+    ''' continue button and the trial message with OK.
+    ''' </summary>
+    Public Shared Function Main() As frmArrows
+        Handlers(GetType(ArrowsOk)) = Sub(f) CType(f, ArrowsOk).btnExit.PerformClick()
+        Dim frm As New frmArrows
+        frm.Show()
+        Pump()
+        Messages.Clear()
+        Return frm
+    End Function
+
+    ''' <summary>Opens screen n of the main window (updateMain) and returns it.</summary>
+    Public Shared Function Screen(Of T As Control)(ByVal frm As frmArrows, ByVal n As Integer) As T
+        frm.updateMain(n)
+        Pump()
+        Return CType(frm.pnlMain.Controls(0), T)
+    End Function
+
+    ''' <summary>Answers the next open or save dialog: types the path and presses its open/save button.</summary>
+    Public Shared Sub ChooseFile(ByVal path As String)
+        Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Handlers(GetType(CommonDialog).GetNestedType("DialogForm", Hidden)) =
+            Sub(f)
+                Dim dialog As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
+                CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dialog), ComboBox).Text = path
+                CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button).PerformClick()
+            End Sub
+    End Sub
+
+    ''' <summary>One value read back through the program's own database class.</summary>
+    Public Shared Function Scalar(ByVal sql As String) As Object
+        Return New db(sbModule.curDB).ExecuteDataScalar(sql)
+    End Function
+
     ''' <summary>Lets the form's queued events run.</summary>
     Public Shared Sub Pump()
         For i As Integer = 1 To 5
