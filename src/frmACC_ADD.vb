@@ -321,7 +321,7 @@ Public Class frmACC_ADD
                     TXT_ONLINE_RATE.Text = db.FixDBNull(oRs("INV_ONLINE_RATE"), "")
                     TXT_INV_MINCOM_AMT.Text = FormatMoney(oRs("INV_MINCOM_AMT"))
 
-                    txt_date.Value = displayDate(oRs("INV_START_DATE"))
+                    txt_date.Value = oRs("INV_START_DATE")
 
                     TXT_COMMENT.Text = db.FixDBNull(oRs("INV_COMMENT"), "")
                     If oRs("INV_STATUS") = "1" Then

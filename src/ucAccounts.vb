@@ -1103,7 +1103,7 @@ Public Class ucAccounts
                     Me.TAB_TRANS.SelectedIndex = 0
                     EnableControls("D", True)
 
-                    txtd_date.Value = lvi.SubItems(1).Text
+                    txtd_date.Value = Date.ParseExact(lvi.SubItems(1).Text, "yyyy/dd/MM", Nothing)
                     txtd_amount.Text = lvi.SubItems(4).Text
                     txtd_desc.Text = lvi.SubItems(2).Text
                     ddld_cat.SelectedValue = lvi.SubItems(14).Text
@@ -1115,7 +1115,7 @@ Public Class ucAccounts
 
                     txtw_Amount.Tag = ""
                     txtw_Amount.Tag = lvi.SubItems(5).Text.Replace(",", "")
-                    txtw_date.Value = lvi.SubItems(1).Text
+                    txtw_date.Value = Date.ParseExact(lvi.SubItems(1).Text, "yyyy/dd/MM", Nothing)
                     txtw_Amount.Text = lvi.SubItems(5).Text
                     txtw_desc.Text = lvi.SubItems(2).Text
                     ddlw_cat.SelectedValue = lvi.SubItems(14).Text
@@ -1151,7 +1151,7 @@ Public Class ucAccounts
 
                 ddlt_From.Enabled = False
                 ddlt_To.Enabled = False
-                txtt_date.Value = lvi.SubItems(1).Text
+                txtt_date.Value = Date.ParseExact(lvi.SubItems(1).Text, "yyyy/dd/MM", Nothing)
                 txtt_Amount.Text = tr_amount
                 txtt_desc.Text = lvi.SubItems(2).Text
                 ddlt_cat.SelectedValue = lvi.SubItems(14).Text

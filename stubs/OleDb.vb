@@ -152,8 +152,9 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>
-        ''' Columns that SQLite gives no declared type (a view's expressions) are typed from their
-        ''' values: numbers as Decimal, as Jet's currency sums are.
+        ''' Amounts come back as Decimal, as Jet's currency does. Whole-number columns come back as
+        ''' text: the program sets the keys of its bound lists as text, which .NET converts to the
+        ''' column's type and Mono's ListControl does not.
         ''' </summary>
         Friend Function Materialize(ByVal name As String) As DataTable
             Dim table As New DataTable(name)
@@ -170,7 +171,8 @@ Namespace Global.System.Data.OleDb
                     For Each values As Object() In rows
                         If values(c) Is DBNull.Value Then Continue For
                         Dim t As Type = values(c).GetType()
-                        If Not declared AndAlso (t Is GetType(Long) OrElse t Is GetType(Double)) Then t = GetType(Decimal)
+                        If t Is GetType(Double) OrElse (Not declared AndAlso t Is GetType(Long)) Then t = GetType(Decimal)
+                        If t Is GetType(Long) Then t = GetType(String)
                         If type Is Nothing OrElse type Is t OrElse (type Is GetType(Long) AndAlso t Is GetType(Double)) Then
                             type = t
                         ElseIf Not (type Is GetType(Double) AndAlso t Is GetType(Long)) Then

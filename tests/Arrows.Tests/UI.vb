@@ -36,7 +36,11 @@ Public Class UI
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        t.Join()
+        If Not t.Join(TimeSpan.FromSeconds(60)) Then
+            Dim open As String = String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name))
+            t.Abort()
+            Throw New TimeoutException("The test did not finish; open: " & open & "; messages: " & String.Join(" | ", Messages))
+        End If
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
@@ -52,7 +56,9 @@ Public Class UI
                 Next
             ElseIf Handlers.ContainsKey(f.GetType()) Then
                 handled.Add(f)
-                Handlers(f.GetType())(f)
+                ' Run outside the tick, so that the timer goes on answering the dialogs it opens.
+                Dim handler As Action(Of Form) = Handlers(f.GetType())
+                f.BeginInvoke(Sub() handler(f))
             End If
         Next
     End Sub
@@ -87,6 +93,34 @@ Public Class UI
                 CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button).PerformClick()
             End Sub
     End Sub
+
+    ''' <summary>
+    ''' Adds accounts on the account form that the accounts screen opens (TSB_ACCOUNTS), each given
+    ''' as {type, account number, opening balance}, and returns the accounts screen.
+    ''' </summary>
+    Public Shared Function AddAccounts(ByVal frm As frmArrows, ByVal ParamArray accounts()() As String) As ucAccounts
+        Dim uc As ucAccounts = Screen(Of ucAccounts)(frm, 6)
+        Handlers(GetType(frmACC_ADD)) =
+            Sub(f)
+                Dim a As frmACC_ADD = CType(f, frmACC_ADD)
+                For Each account As String() In accounts
+                    Ctl(Of ToolStripItem)(a, "TS_ADDRECORD").PerformClick()
+                    a.DDL_ACC_TYPE.SelectedValue = account(0)
+                    a.txt_ACC_NUM.Text = account(1)
+                    a.TXT_BALANCE.Text = account(2)
+                    Ctl(Of ToolStripItem)(a, "TS_SAVERECORD").PerformClick()
+                Next
+                a.TS_EXITWIN.PerformClick()
+            End Sub
+        uc.TSB_ACCOUNTS.PerformClick()
+        Pump()
+        Return uc
+    End Function
+
+    ''' <summary>A control or tool strip item of a form that the designer keeps private, by name.</summary>
+    Public Shared Function Ctl(Of T)(ByVal owner As Object, ByVal name As String) As T
+        Return CType(owner.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(owner), T)
+    End Function
 
     ''' <summary>One value read back through the program's own database class.</summary>
     Public Shared Function Scalar(ByVal sql As String) As Object
