@@ -37,6 +37,9 @@ INSERT INTO T_APPCONFIG (APP_ID, APP_NAME, APP_RELEASE_DT, APP_RELEASE_VERSION, 
   VALUES (1, 'Arrows', '2026-12-15 00:00:00', '1.0', 0, '2026', '', '', '', '');
 INSERT INTO T_BANKS (BNK_NAME) VALUES ('الرياض'), ('الجزيرة'), ('السعودي الهولندي'), ('السعودي الفرنسي'),
   ('السعودي البريطاني'), ('العربي الوطني'), ('السعودي الأمريكي'), ('الراجحي'), ('استثمار'), ('البلاد');
+INSERT INTO T_CATEGORY (CAT_DESC, CAT_TYPE, CAT_STATUS, CAT_PARENT, CAT_BUDGET, CAT_MAIN, CAT_FREQUENCY, CAT_COMMENT,
+  CAT_EDIT_CD, CAT_EDIT_DT) VALUES ('دخل', '1', '1', 0, 0, '1', '1', '', 1, '2026-12-15 00:00:00'),
+  ('مصروف', '2', '1', 0, 0, '1', '1', '', 1, '2026-12-15 00:00:00');
 INSERT INTO T_URLS (URL_DESC, URL_ADDRESS, URL_STATUS, URL_ORDER, URL_FAVORITE, URL_COMMENT) VALUES
   ('تداول', 'http://www.tadawul.com.sa/', '1', 1, '1', ''),
   ('آخر تحديث للبرنامج', 'http://www.portfolio-updates.example/', '1', 2, '1', ''),

@@ -438,9 +438,9 @@ Public Class frmCategory
         txt_CAT_SUBDESC.Enabled = True
         txt_CAT_SUBDESC.Text = ""
 
-        ddl_CAT_FREQUENCY.SelectedValue = 1
-        ddl_CAT_TYPE.SelectedValue = 1
-        ddl_CAT_STATUS.SelectedValue = 1
+        ddl_CAT_FREQUENCY.SelectedValue = "1"
+        ddl_CAT_TYPE.SelectedValue = "1"
+        ddl_CAT_STATUS.SelectedValue = "1"
 
         txt_CAT_COMMENT.Text = ""
 
@@ -475,9 +475,9 @@ Public Class frmCategory
         If IsNumeric(sCatID) Then
 
             If cCat.IsIncomeCategory(sCatID) Then
-                ddl_CAT_TYPE.SelectedValue = 1
+                ddl_CAT_TYPE.SelectedValue = "1"
             Else
-                ddl_CAT_TYPE.SelectedValue = 2
+                ddl_CAT_TYPE.SelectedValue = "2"
             End If
         End If
 

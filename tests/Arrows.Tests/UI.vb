@@ -11,10 +11,11 @@ Public Class UI
     Public Shared ReadOnly Answers As New Queue(Of DialogResult)
     Public Shared ReadOnly Handlers As New Dictionary(Of Type, Action(Of Form))
     Private Shared ReadOnly handled As New HashSet(Of Form)
+    Private Shared handlerFailure As Exception
 
     Public Shared Sub Run(ByVal body As Action)
         Dim failure As Exception = Nothing
-        Messages.Clear() : Answers.Clear() : Handlers.Clear() : handled.Clear()
+        Messages.Clear() : Answers.Clear() : Handlers.Clear() : handled.Clear() : handlerFailure = Nothing
         Dim dir As String = Path.Combine(Path.GetTempPath(), "arrows-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SAARROWS.sql"), Path.Combine(dir, "SAARROWS.sql"))
@@ -41,6 +42,7 @@ Public Class UI
             t.Abort()
             Throw New TimeoutException("The test did not finish; open: " & open & "; messages: " & String.Join(" | ", Messages))
         End If
+        If handlerFailure IsNot Nothing Then failure = handlerFailure
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
@@ -58,7 +60,14 @@ Public Class UI
                 handled.Add(f)
                 ' Run outside the tick, so that the timer goes on answering the dialogs it opens.
                 Dim handler As Action(Of Form) = Handlers(f.GetType())
-                f.BeginInvoke(Sub() handler(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      handler(f)
+                                  Catch ex As Exception
+                                      handlerFailure = ex
+                                      f.Close()
+                                  End Try
+                              End Sub)
             End If
         Next
     End Sub
