@@ -138,8 +138,7 @@ Public Class clsT_XSALINFO
 
         Try
             Dim iResult As Integer = 0
-            Dim sMessage As String = Nothing
-            iResult = runStatement(strsql, sMessage, sSAL_BUY_SEQ, sSAL_DATE, sSAL_QTY, sSAL_PRICE, sSAL_RATE, sSAL_RATE_NETBANK.Trim, sSAL_SEQ)
+            iResult = runStatement(strsql, errorMsg, sSAL_BUY_SEQ, sSAL_DATE, sSAL_QTY, sSAL_PRICE, sSAL_RATE, sSAL_RATE_NETBANK.Trim, sSAL_SEQ)
         Catch ex As Exception
             updateXSALINFO = False
         End Try

@@ -22,7 +22,7 @@ Public Class frmSale
         LV_ACC_HEADER()
         LOAD_LV_MYARROWS_header()
         LOAD_lv_Sales_header()
-        wb_hlpSale.DocumentText = cHelp.buyHelp()
+        wb_hlpSale.DocumentText = cHelp.saleHelp()
         LOAD_DATA()
     End Sub
 

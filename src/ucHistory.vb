@@ -539,7 +539,6 @@ Public Class ucHistory
             Else
                 Dim msg As String = "تستطيع تحميل بيانات الأسعار من موقع  www.daily-prices.example"
                 MessageBox.Show("لا يوجد بيانات للأسعار في هذا التاريخ " & strDate & vbCrLf & vbCrLf & msg, "لا يوجد بيانات", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, Windows.Forms.MessageBoxOptions.RtlReading)
-                Return
             End If
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)

@@ -229,8 +229,6 @@ Partial Public Class ucInvest
                         LV_SALES.Items.Add(lv)
                         iCount = iCount + 1
                     Loop
-                    ' The totals boxes are written only when at least one sale row was read; with
-                    ' no rows they are left unchanged.
                     If LV_SALES.Items.Count > 0 Then
                         ' Column 0 is never resized, so the sequence number stays hidden. The date
                         ' column fits its content; the others fit their headers.
@@ -241,9 +239,6 @@ Partial Public Class ucInvest
                         LV_SALES.AutoResizeColumn(5, ColumnHeaderAutoResizeStyle.HeaderSize)
                         LV_SALES.AutoResizeColumn(6, ColumnHeaderAutoResizeStyle.HeaderSize)
 
-                        txt_totalAmt.Text = FormatMoney(CStr(dSUM_SAL_AMT))
-                        txt_NetRate.Text = FormatMoney(CStr(dSUM_SAL_RATE_AMT))
-                        txt_NetAmt.Text = FormatMoney(CStr(dSUM_SAL_TOTAL))
 
                     End If
 
@@ -253,6 +248,10 @@ Partial Public Class ucInvest
             Else
                 MessageBox.Show("dr is nothing")
             End If
+            ' The totals are written for every purchase, 0.00 when it has no sales.
+            txt_totalAmt.Text = FormatMoney(CStr(dSUM_SAL_AMT))
+            txt_NetRate.Text = FormatMoney(CStr(dSUM_SAL_RATE_AMT))
+            txt_NetAmt.Text = FormatMoney(CStr(dSUM_SAL_TOTAL))
 
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)
@@ -490,7 +489,7 @@ Partial Public Class ucInvest
             ddl_t2Account.DataSource = dt
             ddl_t2Account.DisplayMember = "DISP_VAL"
             ddl_t2Account.ValueMember = "INV_SEQ"
-            ddl_t2Account.SelectedValue = 0
+            ddl_t2Account.SelectedValue = "0"
 
         Catch ex As Exception
 

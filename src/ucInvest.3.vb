@@ -58,7 +58,7 @@ Partial Public Class ucInvest
                 Ztxt_BuyDate.Text = cSAArrows.getArrowsDate(cARROWS.sBI_BUY_DATE, "yyyy/dd/MM")
                 Ztxt_CompCode.Text = cARROWS.sBI_BUY_COMP_CD
                 Ztxt_CompName.Text = cARROWS.sCI_COMP_NAME
-                Ztxt_AccNum.Text = cARROWS.sBI_BUY_INV_SEQ & "(" & cARROWS.sBNK_NAME & ")"
+                Ztxt_AccNum.Text = cARROWS.sINV_ACC_NUM & "(" & cARROWS.sBNK_NAME & ")"
                 Ztxt_sBUY_QTY.Text = cARROWS.sBI_BUY_QTY
                 Ztxt_sBUY_PRICE.Text = cARROWS.sBI_BUY_PRICE
                 Ztxt_sBUY_AMT.Text = FormatMoney(cARROWS.sBI_BUY_AMT)

@@ -4,13 +4,6 @@ Public Class AccountsTests
         Return uc.LV_ACCOUNTS.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & "=" & i.SubItems(4).Text).ToArray()
     End Function
 
-    Private Shared Sub SelectRow(ByVal lv As ListView, ByVal index As Integer)
-        For Each item As ListViewItem In lv.Items
-            item.Selected = (item.Index = index)
-        Next
-        UI.Pump()
-    End Sub
-
     ''' <summary>
     ''' The account form refuses a missing account number and a balance that is not a number, adds
     ''' a bank and a portfolio account, and shows and edits one with its opening date as saved.
@@ -37,7 +30,7 @@ Public Class AccountsTests
                            a.txt_ACC_NUM.Text = "P1"
                            a.TXT_BALANCE.Text = "20000"
                            UI.Ctl(Of ToolStripItem)(a, "TS_SAVERECORD").PerformClick()
-                           SelectRow(a.LV_ACCS, 0)
+                           UI.ClickRow(a.LV_ACCS, 0)
                            shown = a.txt_date.Value
                            a.txt_ACC_NUM.Text = "A2"
                            UI.Ctl(Of ToolStripItem)(a, "TS_SAVERECORD").PerformClick()
@@ -104,7 +97,7 @@ Public Class AccountsTests
                    uc.txtd_date.Value = New Date(2026, 11, 5)
                    uc.txtd_amount.Text = "500"
                    uc.TSB_SAVE.PerformClick()
-                   SelectRow(ledger, 1)
+                   UI.ClickRow(ledger, 1)
                    uc.TSB_EDIT.PerformClick()
                    Assert.Equal(New Date(2026, 11, 5), uc.txtd_date.Value)
                    uc.txtd_amount.Text = "700"
@@ -114,7 +107,7 @@ Public Class AccountsTests
                    uc.TSB_WITHDRAWL.PerformClick()
                    uc.txtw_Amount.Text = "200"
                    uc.TSB_SAVE.PerformClick()
-                   SelectRow(ledger, 2)
+                   UI.ClickRow(ledger, 2)
                    uc.TSB_EDIT.PerformClick()
                    uc.txtw_Amount.Text = "2000"
                    uc.TSB_SAVE.PerformClick()
@@ -125,13 +118,13 @@ Public Class AccountsTests
                    uc.TSB_TRANSFER.PerformClick()
                    uc.txtt_Amount.Text = "300"
                    uc.TSB_SAVE.PerformClick()
-                   SelectRow(ledger, 3)
+                   UI.ClickRow(ledger, 3)
                    uc.TSB_EDIT.PerformClick()
                    uc.txtt_Amount.Text = "400"
                    uc.TSB_SAVE.PerformClick()
                    Assert.Equal({"B1=1,100.00", "C1=400.00"}, Balances(uc))
 
-                   SelectRow(ledger, 3)
+                   UI.ClickRow(ledger, 3)
                    uc.TSB_DELETE.PerformClick()
                    Assert.Equal("لقد تم حذف المعامله بنجاح", UI.Messages.Last())
                    Assert.Equal({"B1=1,500.00", "C1=0.00"}, Balances(uc))
@@ -150,7 +143,7 @@ Public Class AccountsTests
                    Dim ledger As ListView = UI.Ctl(Of ListView)(uc, "LV_TRANS")
                    Assert.Equal("795.00", ledger.Items(1).SubItems(7).Text)
                    For Each row As Integer In {0, 1}
-                       SelectRow(ledger, row)
+                       UI.ClickRow(ledger, row)
                        uc.TSB_EDIT.PerformClick()
                        uc.TSB_DELETE.PerformClick()
                    Next

@@ -1,29 +1,12 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Threading
 
 ''' <summary>The load screen (ucLoadStocks) against the stand-in exchange site and a saved page.</summary>
 Public Class LoadStocksTests
-    Private Shared ReadOnly Page As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "market.htm")
-    Private Shared site As Thread
-
-    ''' <summary>Starts the stand-in site once, on loopback, and points http_proxy at it.</summary>
-    Private Shared Sub StartSite()
-        If site IsNot Nothing Then Return
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
-        site = New Thread(Sub() MarketSite.Program.Serve(port, Page)) With {.IsBackground = True}
-        site.Start()
-        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port)
-        Thread.Sleep(300)
-    End Sub
+    Private Shared ReadOnly Page As String = UI.Page
 
     <Fact>
     Public Sub LoadListsThePageAndSavesSectorsCompaniesAndPrices()
-        StartSite()
+        UI.StartSite()
         UI.Run(Sub()
                    Dim uc As ucLoadStocks = UI.Screen(Of ucLoadStocks)(UI.Main(), 2)
                    uc.btnLoad.PerformClick()
@@ -50,7 +33,7 @@ Public Class LoadStocksTests
     ''' </summary>
     <Fact>
     Public Sub SecondLoadAsksBeforeReplacingTheDay()
-        StartSite()
+        UI.StartSite()
         UI.Run(Sub()
                    Dim uc As ucLoadStocks = UI.Screen(Of ucLoadStocks)(UI.Main(), 2)
                    uc.btnLoad.PerformClick()

@@ -131,6 +131,37 @@ Public Class UI
         Return CType(owner.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(owner), T)
     End Function
 
+    Public Shared ReadOnly Page As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "market.htm")
+    Private Shared site As Thread
+
+    ''' <summary>Starts the stand-in exchange site once, on loopback, and points http_proxy at it.</summary>
+    Public Shared Sub StartSite()
+        If site IsNot Nothing Then Return
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        site = New Thread(Sub() MarketSite.Program.Serve(port, Page)) With {.IsBackground = True}
+        site.Start()
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port)
+        Thread.Sleep(300)
+    End Sub
+
+    ''' <summary>Loads the day's prices of the sample page on the load screen (btnLoad).</summary>
+    Public Shared Sub LoadPrices(ByVal frm As frmArrows)
+        StartSite()
+        Screen(Of ucLoadStocks)(frm, 2).btnLoad.PerformClick()
+    End Sub
+
+    ''' <summary>Clicks a row of a list as a user does: it becomes the only selected row, then Click.</summary>
+    Public Shared Sub ClickRow(ByVal lv As ListView, ByVal index As Integer)
+        For Each item As ListViewItem In lv.Items
+            item.Selected = (item.Index = index)
+        Next
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lv, {EventArgs.Empty})
+        Pump()
+    End Sub
+
     ''' <summary>One value read back through the program's own database class.</summary>
     Public Shared Function Scalar(ByVal sql As String) As Object
         Return New db(sbModule.curDB).ExecuteDataScalar(sql)
