@@ -3,7 +3,6 @@
 ' (the password is ignored) is created from the schema script beside it (SAARROWS.sql for
 ' SAARROWS.SAD) when it does not exist. Only the Jet dialect that the program's SQL uses is taken:
 ' #MM/dd/yyyy# date literals, + joining text, ? parameters by position, and dates passed as text.
-Imports System.Data.Common
 Imports System.Globalization
 Imports System.IO
 Imports System.Text
@@ -173,11 +172,7 @@ Namespace Global.System.Data.OleDb
                         Dim t As Type = values(c).GetType()
                         If t Is GetType(Double) OrElse (Not declared AndAlso t Is GetType(Long)) Then t = GetType(Decimal)
                         If t Is GetType(Long) Then t = GetType(String)
-                        If type Is Nothing OrElse type Is t OrElse (type Is GetType(Long) AndAlso t Is GetType(Double)) Then
-                            type = t
-                        ElseIf Not (type Is GetType(Double) AndAlso t Is GetType(Long)) Then
-                            type = GetType(Object)
-                        End If
+                        type = If(type Is Nothing OrElse type Is t, t, GetType(Object))
                     Next
                     Dim colName As String = reader.GetName(c)
                     While table.Columns.Contains(colName)
