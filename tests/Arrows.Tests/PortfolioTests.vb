@@ -252,14 +252,14 @@ Public Class PortfolioTests
                    h.tab_history.SelectedIndex = 1
                    UI.Pump()
                    Assert.Equal(2, UI.Messages.Count)
+                   ' The list is not left frozen by the day without prices.
+                   Assert.False(Convert.ToBoolean(GetType(ListView).GetField("updating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(h.lv_Company)))
                    h.tab_history.SelectedIndex = 0
                    h.dtp_date.Value = New Date(2026, 12, 15)
                    h.tab_history.SelectedIndex = 1
                    UI.Pump()
                    Assert.Equal({"|الاسمنت", "3020|اسمنت اليمامة"},
                                 h.lv_Company.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text).ToArray())
-                   ' The list is not left frozen by the day without prices.
-                   Assert.Equal(0, CInt(GetType(ListView).GetField("updating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(h.lv_Company)))
                End Sub)
     End Sub
 
