@@ -73,6 +73,7 @@ Namespace Global.System.Data.OleDb
         Public Property Connection As OleDbConnection
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
+        Private Const StoredDate As String = "yyyy-MM-dd HH:mm:ss"
         Private Shared ReadOnly DateText As New Regex("^\d{1,2}/\d{1,2}/\d{4}( \d{1,2}:\d{2}(:\d{2})?( [AP]M)?)?$")
 
         Public Sub New()
@@ -111,7 +112,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Private Shared Function ToStored(ByVal text As String) As String
-            Return Date.Parse(text.Trim(), CultureInfo.InvariantCulture).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+            Return Date.Parse(text.Trim(), CultureInfo.InvariantCulture).ToString(StoredDate, CultureInfo.InvariantCulture)
         End Function
 
         Private Function Build() As SqliteCommand
@@ -120,7 +121,7 @@ Namespace Global.System.Data.OleDb
             For i As Integer = 0 To Parameters.Values.Count - 1
                 Dim value As Object = Parameters.Values(i)
                 If TypeOf value Is Date Then
-                    value = CDate(value).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+                    value = CDate(value).ToString(StoredDate, CultureInfo.InvariantCulture)
                 ElseIf TypeOf value Is String AndAlso DateText.IsMatch(CStr(value)) Then
                     value = ToStored(CStr(value))
                 End If
