@@ -34,11 +34,11 @@ Public Class cHelp
         ' The account and stock picker sections appear only on the buy page, and each one needs
         ' its own gif in SAHelp.
         strHTML = strHTML & "<p class=heading>أختار رقم الحساب<br><span class=content>" & vbCrLf
-        strHTML = strHTML & "<img src=" & strPath & "buyselectacc.gif alt=""أختار رقم الحساب""></img>" & vbCrLf
+        strHTML = strHTML & "<img src=""" & strPath & "buyselectacc.gif"" alt=""أختار رقم الحساب""></img>" & vbCrLf
         strHTML = strHTML & "</span></p>"
 
         strHTML = strHTML & "<p class=heading>أختار الشركه<br><span class=content>" & vbCrLf
-        strHTML = strHTML & "<img src=" & strPath & "buyselectstock.gif alt=""أختار الشركه""></img>" & vbCrLf
+        strHTML = strHTML & "<img src=""" & strPath & "buyselectstock.gif"" alt=""أختار الشركه""></img>" & vbCrLf
         strHTML = strHTML & "</span></p>"
 
         strHTML = strHTML & "<p class=heading>الكميه<br><span class=content>" & vbCrLf
@@ -58,7 +58,7 @@ Public Class cHelp
         strHTML = strHTML & "</span></p>" & vbCrLf
         ' The commission diagram comes after the closing paragraph, so the content class does not
         ' style it.
-        strHTML = strHTML & "<img src=" & strPath & "rate_amt_calc.gif alt=""طريقة حساب العموله""></img>" & vbCrLf
+        strHTML = strHTML & "<img src=""" & strPath & "rate_amt_calc.gif"" alt=""طريقة حساب العموله""></img>" & vbCrLf
 
         strHTML = strHTML & "</body>" & vbCrLf
         strHTML = strHTML & "</html>" & vbCrLf
@@ -107,7 +107,7 @@ Public Class cHelp
         strHTML = strHTML & "أيضاً بأمكان المستخدم ادخال مبلغ النسبه مباشره في هذه الخانه و عندها سوف لن يقوم النظام " & vbCrLf
         strHTML = strHTML & "بحساب النسبه المؤيه بل سوف يحسب المبلغ الذي تم ادخاله." & vbCrLf
         strHTML = strHTML & "</span></p>" & vbCrLf
-        strHTML = strHTML & "<img src=" & strPath & "rate_amt_calc.gif alt=""طريقة حساب العموله""></img>" & vbCrLf
+        strHTML = strHTML & "<img src=""" & strPath & "rate_amt_calc.gif"" alt=""طريقة حساب العموله""></img>" & vbCrLf
 
         strHTML = strHTML & "</body>" & vbCrLf
         strHTML = strHTML & "</html>" & vbCrLf

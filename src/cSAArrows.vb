@@ -153,11 +153,11 @@ Public Class cSAArrows
                             level = level + 1
                         End If
                     End If
-                    ' The row colours are set on the whole row once for every subitem. The palette
-                    ' entries must be added before this lookup.
+                    ' The row colours are set on the whole row once for every subitem. A colour with
+                    ' no palette entry leaves the row's colour as it is.
                     xApp.Rows(CStr(irow) & ":" & CStr(irow)).select()
-                    xApp.Selection.Interior.ColorIndex = vals.Item(li.BackColor.ToString)
-                    xApp.Selection.Font.ColorIndex = vals.Item(li.ForeColor.ToString)
+                    If vals.ContainsKey(li.BackColor.ToString) Then xApp.Selection.Interior.ColorIndex = vals.Item(li.BackColor.ToString)
+                    If vals.ContainsKey(li.ForeColor.ToString) Then xApp.Selection.Font.ColorIndex = vals.Item(li.ForeColor.ToString)
                 End If
             Next
             irow = irow + 1

@@ -37,7 +37,7 @@ Public Class clsCategory
         Else
             sqlStr = " SELECT CAT_TYPE FROM T_CATEGORY WHERE CAT_CD = " & strCatID
             dtTemp = Me.executeSQL(sqlStr)
-            If (dtTemp IsNot Nothing) Then
+            If (dtTemp IsNot Nothing) AndAlso dtTemp.Rows.Count > 0 Then
                 ' Only CAT_TYPE "1" counts as income. This file has no Option Strict On, so the
                 ' comparison is made late-bound.
                 If (dtTemp.Rows(0).Item("CAT_TYPE") = "1") Then bResult = True
@@ -59,7 +59,7 @@ Public Class clsCategory
         dtTemp = executeSQL(sqlStr)
 
         If (dtTemp IsNot Nothing) Then
-            CatseNo = CStr(dtTemp.Rows(0).Item("MAXCATCD"))
+            CatseNo = db.FixDBNull(dtTemp.Rows(0).Item("MAXCATCD"), "")
         End If
         Return CatseNo
 

@@ -153,7 +153,7 @@ Public Class clsQ_MYARROWS_OLD
                 Me.sCUR_PROFITLOSS = db.FixDBNull(dr.Item("CUR_PROFITLOSS"), "")
             End If
         Catch ex As Exception
-
+            errorMsg = ex.Message
         End Try
 
         Return dt

@@ -74,9 +74,9 @@ Public Class clsT_APPCONFIG
         sSQL &= " APP_OWNERNAME "
         sSQL &= " ) VALUES ( "
         sSQL &= db.PrepareStr(sAPP_NAME) & ", "
-        ' Date literals go between # marks. IsSqlDate parses with the current culture, so the text
-        ' must also be a form the database reads as a date.
-        sSQL &= "#" & sAPP_RELEASE_DT & "#, "
+        ' Date literals go between # marks, month first. IsSqlDate parses with the current culture,
+        ' and the date is written again in the form the database reads.
+        sSQL &= "#" & getGregDate(CDate(sAPP_RELEASE_DT)) & "#, "
         sSQL &= db.PrepareStr(sAPP_RELEASE_VERSION) & ", "
         sSQL &= sAPP_HIJRI_ADJUST & ", "
         sSQL &= db.PrepareStr(sAPP_CUR_YEAR) & ", "
@@ -107,7 +107,7 @@ Public Class clsT_APPCONFIG
 
         sSQL &= " UPDATE T_APPCONFIG SET "
         sSQL &= " APP_NAME = " & db.PrepareStr(sAPP_NAME) & ", "
-        sSQL &= " APP_RELEASE_DT = #" & sAPP_RELEASE_DT & "#, "
+        sSQL &= " APP_RELEASE_DT = #" & getGregDate(CDate(sAPP_RELEASE_DT)) & "#, "
         sSQL &= " APP_RELEASE_VERSION = " & db.PrepareStr(sAPP_RELEASE_VERSION) & ", "
         sSQL &= " APP_HIJRI_ADJUST = " & sAPP_HIJRI_ADJUST & ", "
         sSQL &= " APP_CUR_YEAR = " & db.PrepareStr(sAPP_CUR_YEAR) & ", "

@@ -84,7 +84,7 @@ Public Class clsT_CATEGORY
         sSQL &= ncUtils.PrepareStr(sCAT_FREQUENCY) & ", "
         sSQL &= ncUtils.PrepareStr(sCAT_COMMENT) & ", "
         sSQL &= sCAT_EDIT_CD & ", "
-        sSQL &= "#" & sCAT_EDIT_DT & "# "
+        sSQL &= "#" & getGregDate(CDate(sCAT_EDIT_DT)) & "# "
         sSQL &= " ) "
 
         Try
@@ -115,7 +115,7 @@ Public Class clsT_CATEGORY
         sSQL &= " CAT_FREQUENCY = " & ncUtils.PrepareStr(sCAT_FREQUENCY) & ", "
         sSQL &= " CAT_COMMENT = " & ncUtils.PrepareStr(sCAT_COMMENT) & ", "
         sSQL &= " CAT_EDIT_CD = " & sCAT_EDIT_CD & ", "
-        sSQL &= " CAT_EDIT_DT = #" & sCAT_EDIT_DT & "# "
+        sSQL &= " CAT_EDIT_DT = #" & getGregDate(CDate(sCAT_EDIT_DT)) & "# "
         sSQL &= " WHERE CAT_CD = " & sCAT_CD
 
         Try

@@ -75,6 +75,7 @@ Public Class clsT_XSALINFO
             Dim iResult As Integer = 0
             ' Only SAL_RATE_NETBANK is trimmed before it is written.
             iResult = runStatement(strsql, errorMsg, sSAL_BUY_SEQ, sSAL_DATE, sSAL_QTY, sSAL_PRICE, sSAL_RATE, sSAL_RATE_NETBANK.Trim)
+            If iResult = 0 Then InsertXSALINFO = False
         Catch ex As Exception
             InsertXSALINFO = False
         End Try
@@ -119,6 +120,7 @@ Public Class clsT_XSALINFO
                 End Using
             End Using
         Catch ex As Exception
+            errorMsg = ex.Message
         End Try
         Return dbds.Tables(0)
     End Function
@@ -139,6 +141,7 @@ Public Class clsT_XSALINFO
         Try
             Dim iResult As Integer = 0
             iResult = runStatement(strsql, errorMsg, sSAL_BUY_SEQ, sSAL_DATE, sSAL_QTY, sSAL_PRICE, sSAL_RATE, sSAL_RATE_NETBANK.Trim, sSAL_SEQ)
+            If iResult = 0 Then updateXSALINFO = False
         Catch ex As Exception
             updateXSALINFO = False
         End Try
@@ -177,17 +180,20 @@ Public Class clsT_XSALINFO
                 sSAL_RATE_NETBANK = db.FixDBNull(dr("SAL_RATE_NETBANK"), "")
             End If
         Catch ex As Exception
+            If String.IsNullOrEmpty(errorMsg) Then errorMsg = ex.Message
         End Try
     End Function
 
     ''' <summary>
-    ''' Runs the given SQL text unchanged and returns the first table, or Nothing on failure.
+    ''' Runs the given SQL text unchanged and returns the first table, or Nothing on failure, with the
+    ''' database's error text in errorMsg.
     ''' </summary>
     Public Function executeSQL(ByVal sSQL As String) As DataTable
         executeSQL = Nothing
         Try
             executeSQL = _db.FillDataset(sSQL, "").Tables(0)
         Catch ex As Exception
+            errorMsg = _db.errorMsg
         End Try
     End Function
 End Class

@@ -7,8 +7,8 @@ Public Class clsXSALINFO
     End Sub
 
     ''' <summary>
-    ''' An empty saleID deletes the row keyed by this object's sSAL_SEQ. Any failure, including a
-    ''' non-numeric id, is caught and dropped, so callers get no signal.
+    ''' An empty saleID deletes the row keyed by this object's sSAL_SEQ. A database failure leaves
+    ''' its text in errorMsg; a non-numeric id is caught and dropped.
     ''' </summary>
     Public Sub deleteXSALINFO(Optional ByVal saleID As String = "")
         Dim sSQL As String = ""

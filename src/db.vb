@@ -117,11 +117,11 @@ Public Class db
         'Tool for select with reader object
         ExecuteDataReader = Nothing
         Dim rs As OleDbDataReader
+        Dim dbcnn As OleDbConnection = Nothing
         bErrorStatus = False
         errorMsg = Nothing
 
         Try
-            Dim dbcnn As OleDbConnection
             Dim dbcmd As OleDbCommand
             dbcnn = New OleDbConnection(cnnString)
             dbcmd = New OleDbCommand()
@@ -139,17 +139,18 @@ Public Class db
             errorMsg = errorMsg & strsql
             bErrorStatus = True
             myDBError.strError = errorMsg
+            If dbcnn IsNot Nothing Then dbcnn.Close()
         End Try
     End Function
 
     Public Function ExecuteDataScalar(ByVal strsql As String) As Object
         'Scalar return only one record, one column
         ExecuteDataScalar = Nothing
+        Dim dbcnn As OleDbConnection = Nothing
         bErrorStatus = False
         errorMsg = Nothing
 
         Try
-            Dim dbcnn As OleDbConnection
             Dim dbcmd As OleDbCommand
             dbcnn = New OleDbConnection(cnnString)
             dbcmd = New OleDbCommand()
@@ -172,6 +173,7 @@ Public Class db
             errorMsg = errorMsg & strsql
             bErrorStatus = True
             myDBError.strError = errorMsg
+            If dbcnn IsNot Nothing Then dbcnn.Close()
         End Try
     End Function
 

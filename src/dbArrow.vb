@@ -62,12 +62,12 @@ Public Class dbArrow
         getInvested_Balance = 0
 
         If AccNum = 0 Then
-            ' In SQL, adding two sums gives NULL if either one is NULL. With balances of 1000 and
-            ' every DEPOSIT_AMT null, the result is NULL, not 1000.
-            strSQL = strSQL & " SELECT SUM(INV_BALANCE) + SUM(DEPOSIT_AMT) AS TOTAL_INVESTED FROM Q_BALANCE "
+            ' In SQL, adding two sums gives NULL if either one is NULL, so a null deposit sum
+            ' counts as 0.
+            strSQL = strSQL & " SELECT SUM(INV_BALANCE) + IIF(SUM(DEPOSIT_AMT) IS NULL, 0, SUM(DEPOSIT_AMT)) AS TOTAL_INVESTED FROM Q_BALANCE "
             strSQL = strSQL & "  WHERE INV_STATUS = '1' AND INV_TYPE = '4'  "
         Else
-            strSQL = strSQL & " SELECT SUM(INV_BALANCE) + SUM(DEPOSIT_AMT) AS TOTAL_INVESTED FROM Q_BALANCE "
+            strSQL = strSQL & " SELECT SUM(INV_BALANCE) + IIF(SUM(DEPOSIT_AMT) IS NULL, 0, SUM(DEPOSIT_AMT)) AS TOTAL_INVESTED FROM Q_BALANCE "
             strSQL = strSQL & "  WHERE INV_STATUS = '1' AND INV_TYPE = '4'  "
             strSQL = strSQL & "    AND INV_SEQ = " & AccNum
         End If

@@ -95,7 +95,7 @@ Public Class frmACC_ADD
         If LV_ACCS.Items.Count > 0 Then
             For Each c As ListViewItem In LV_ACCS.Items
                 If c.Selected Then
-                    j = c.Index - 1
+                    j = c.Index
                     Exit For
                 End If
             Next
@@ -107,6 +107,7 @@ Public Class frmACC_ADD
             dt = objSBDB.FillDataset(sSqlCommand, "").Tables(0)
             If Not String.IsNullOrEmpty(objSBDB.errorMsg) Then
                 displayDBError(objSBDB.errorMsg, "")
+                LV_ACCS.EndUpdate()
                 Exit Sub
             End If
 
@@ -180,6 +181,7 @@ Public Class frmACC_ADD
             ds = objDB.FillDataset(sSqlCommand, "")
             If objDB.getDBErrorStatus Then
                 MessageBox.Show(objDB.getDBError.strError)
+                DDL_BANK_NAME.EndUpdate()
                 Exit Sub
             End If
             DDL_BANK_NAME.DataSource = ds.Tables(0).DefaultView
@@ -264,6 +266,7 @@ Public Class frmACC_ADD
 
             Me.LOAD_DATA()
         Catch ex As Exception
+            displayDBError(ex.Message, "")
         End Try
 
     End Sub
@@ -280,6 +283,7 @@ Public Class frmACC_ADD
         sSqlCommand += "        INV_COMMENT = '" & sComment.Replace("'", "''") & "', "
         sSqlCommand += "        INV_STATUS = '" & sStatus & "', "
         sSqlCommand += "        INV_BNK_SEQ = " & sBnk_seq & ","
+        sSqlCommand += "        INV_START_DATE = #" & sAcc_Date & "#,"
         sSqlCommand += "        INV_MINCOM_AMT = " & sTXT_INV_MINCOM_AMT
 
         sSqlCommand += " WHERE INV_SEQ = " & txt_INV_SEQ.Text
@@ -292,6 +296,7 @@ Public Class frmACC_ADD
 
             Me.LOAD_DATA()
         Catch ex As Exception
+            displayDBError(ex.Message, "")
         End Try
     End Sub
     Private Sub LOAD_ACCDETAIL()
@@ -338,6 +343,7 @@ Public Class frmACC_ADD
             oRs.Close()
             oRs = Nothing
         End Try
+        If oRs IsNot Nothing Then oRs.Close()
         s_action = "UPDATE"
     End Sub
 

@@ -131,9 +131,11 @@ Public Class frmArrows
             Case Is = 7
                 Dim uc As New frmCategory
                 uc.ShowDialog()
+                uc.Dispose()
             Case Is = 8
                 Dim uc As New ArrowsOk
                 uc.ShowDialog()
+                uc.Dispose()
             Case Is = 9
         End Select
         Me.ResumeLayout()

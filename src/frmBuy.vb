@@ -433,6 +433,7 @@ Public Class frmBuy
                 Dim errD As db.DBError = dbd.getDBError
 
                 MessageBox.Show(errD.strError)
+                LV_ACCOUNTS.EndUpdate()
                 Exit Sub
             End If
 
@@ -478,6 +479,7 @@ Public Class frmBuy
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbNewLine & ex.Source & vbNewLine & ex.StackTrace)
         End Try
+        If drd IsNot Nothing Then drd.Close()
         LV_ACCOUNTS.EndUpdate()
     End Sub
     Private Sub Load_Prices()
@@ -497,6 +499,7 @@ Public Class frmBuy
                 Dim errD As db.DBError = dbd.getDBError
 
                 MessageBox.Show(errD.strError)
+                LV_ARROWS.EndUpdate()
                 Exit Sub
             End If
 
@@ -541,6 +544,7 @@ Public Class frmBuy
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbNewLine & ex.Source & vbNewLine & ex.StackTrace)
         End Try
+        If dr IsNot Nothing Then dr.Close()
 
         LV_ARROWS.EndUpdate()
     End Sub

@@ -174,7 +174,7 @@ Public Class frmCategory
         ' sAction is "N" for a new record and "U" for an update. Only in new mode does choosing
         ' main category turn the combo into a free text box, whose Text getValues saves as the
         ' name.
-        If sAction.Equals("N") Then
+        If sAction.Equals("N") And rb_mainCategory.Checked Then
             ddl_CAT_DESC.DropDownStyle = ComboBoxStyle.Simple
             txt_CAT_SUBDESC.Text = ""
             ddl_CAT_DESC.Text = ""
@@ -195,6 +195,12 @@ Public Class frmCategory
     End Sub
 
     Private Sub rb_subCategory_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rb_subCategory.CheckedChanged
+        ' Back from main category in new mode: the combo lists the main categories again.
+        If sAction.Equals("N") And rb_subCategory.Checked Then
+            ddl_CAT_DESC.DropDownStyle = ComboBoxStyle.DropDownList
+            If ddl_CAT_DESC.Items.Count > 0 Then ddl_CAT_DESC.SelectedIndex = 0
+            txt_CAT_SUBDESC.Enabled = True
+        End If
     End Sub
 
     Private Sub CalculateBudget()
@@ -443,6 +449,7 @@ Public Class frmCategory
         ddl_CAT_STATUS.SelectedValue = "1"
 
         txt_CAT_COMMENT.Text = ""
+        txt_CAT_BUDGET.Text = "0"
 
         rb_mainCategory.Enabled = True
         rb_subCategory.Enabled = True

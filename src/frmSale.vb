@@ -172,7 +172,7 @@ Public Class frmSale
             sAction = "NEW"
             LOAD_DATA()
         Catch ex As Exception
-
+            displayDBError(ex.Message, "")
         End Try
     End Sub
     Private Sub UPDATE_RECORD()
@@ -193,11 +193,12 @@ Public Class frmSale
             sAction = "NEW"
             LOAD_DATA()
         Catch ex As Exception
-
+            displayDBError(ex.Message, "")
+            Exit Sub
         End Try
-        ' This is reached only after a successful save or a caught exception. A failed validation
-        ' or a database error exits earlier and keeps EDIT, so the user can correct the data and
-        ' save again.
+        ' This is reached only after a successful save. A failed validation, a database error or
+        ' an exception exits earlier and keeps EDIT, so the user can correct the data and save
+        ' again.
         sAction = "NEW"
     End Sub
 
@@ -602,10 +603,10 @@ Public Class frmSale
                     LV_MYARROWS.AutoResizeColumn(16, ColumnHeaderAutoResizeStyle.HeaderSize)
 
                     LV_MYARROWS.Focus()
-                    ' Setting Selected in code does not raise Click, so update_tab_header is not
-                    ' run here. inhand_qty, buyseq and LV_SALE change only when the user clicks a
-                    ' row.
+                    ' Setting Selected in code does not raise Click, so update_tab_header is run
+                    ' here to bring inhand_qty, buyseq and LV_SALE in step with the selected row.
                     LV_MYARROWS.Items(0).Selected = True
+                    update_tab_header()
                 End If
             Else
                 MessageBox.Show("dr is nothing")
@@ -689,6 +690,7 @@ Public Class frmSale
             If db.getDBErrorStatus() = True Then
                 Dim err As db.DBError = db.getDBError()
                 MessageBox.Show(err.strError)
+                LV_SALE.EndUpdate()
                 Exit Sub
             End If
 
@@ -725,6 +727,7 @@ Public Class frmSale
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)
         End Try
+        If dr IsNot Nothing Then dr.Close()
         LV_SALE.EndUpdate()
     End Sub
 
@@ -745,6 +748,7 @@ Public Class frmSale
             cSale = New clsXSALINFO("", "")
             ' The sale is deleted by the hidden sequence in column 0.
             cSale.deleteXSALINFO(li.Text.Trim)
+            If Not String.IsNullOrEmpty(cSale.errorMsg) Then displayDBError(cSale.errorMsg, "")
 
             LOAD_DATA()
             sAction = "NEW"
@@ -892,6 +896,7 @@ Public Class frmSale
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)
         End Try
+        If dr IsNot Nothing Then dr.Close()
     End Sub
 
     Private Sub lnkHelp_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkHelp.LinkClicked

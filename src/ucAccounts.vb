@@ -278,6 +278,7 @@ Public Class ucAccounts
                 With db.getDBError
                     MessageBox.Show(.strError)
                 End With
+                LV_ACCOUNTS.EndUpdate()
                 Exit Sub
             End If
 
@@ -308,7 +309,7 @@ Public Class ucAccounts
                         LV_ACCOUNTS.AutoResizeColumn(7, ColumnHeaderAutoResizeStyle.HeaderSize)
                         LV_ACCOUNTS.AutoResizeColumn(8, ColumnHeaderAutoResizeStyle.HeaderSize)
 
-                        If lvi_index < 0 Then
+                        If lvi_index < 0 Or lvi_index >= LV_ACCOUNTS.Items.Count Then
                             lvi_index = 0
                         End If
 
@@ -328,6 +329,7 @@ Public Class ucAccounts
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)
         End Try
+        If dr IsNot Nothing Then dr.Close()
         LV_ACCOUNTS.EndUpdate()
     End Sub
 
@@ -360,6 +362,7 @@ Public Class ucAccounts
                 With db.getDBError
                     MessageBox.Show(.strError)
                 End With
+                LV_TRANS.EndUpdate()
                 Exit Sub
             End If
 
@@ -448,13 +451,12 @@ Public Class ucAccounts
                     dr = Nothing
                 End If
             Else
-                dr.Close()
-                dr = Nothing
                 MessageBox.Show("dr is nothing")
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
+        If dr IsNot Nothing Then dr.Close()
         LV_TRANS.EndUpdate()
     End Sub
 
@@ -694,6 +696,7 @@ Public Class ucAccounts
         Dim db As New db(curDB)
         Dim sSQL As String = ""
         Dim sSQL_To As String = ""
+        Dim iTransfer_num As Integer
 
         If sTrans.Equals("D") Or sTrans.Equals("W") Then
 
@@ -711,11 +714,11 @@ Public Class ucAccounts
             sSQL += "'N', "
             sSQL += "0, "
             sSQL += "1, "
-            sSQL += "#" & Today & "# ) "
+            sSQL += "#" & getGregDate(Today) & "# ) "
 
         ElseIf sTrans.Equals("T") Then
 
-            Dim iTransfer_num As Integer = getTransfer_Num()
+            iTransfer_num = getTransfer_Num()
 
             sSQL += " INSERT INTO T_TRANS ( TRNS_DT, TRNS_ACC_CD, TRNS_CAT_CD, TRNS_DESC, TRNS_AMOUNT, "
             sSQL += " TRNS_TYPE, TRNS_CHKNUM, TRNS_COMMENT, TRNS_TRANS_STATUS, TRNS_TRANS_NUM, "
@@ -731,7 +734,7 @@ Public Class ucAccounts
             sSQL += "'Y', "
             sSQL += iTransfer_num & ", "
             sSQL += "1, "
-            sSQL += "#" & Today & "# ) "
+            sSQL += "#" & getGregDate(Today) & "# ) "
 
             sSQL_To += " INSERT INTO T_TRANS ( TRNS_DT, TRNS_ACC_CD, TRNS_CAT_CD, TRNS_DESC, TRNS_AMOUNT, "
             sSQL_To += " TRNS_TYPE, TRNS_CHKNUM, TRNS_COMMENT, TRNS_TRANS_STATUS, TRNS_TRANS_NUM, "
@@ -747,7 +750,7 @@ Public Class ucAccounts
             sSQL_To += "'Y', "
             sSQL_To += iTransfer_num & ", "
             sSQL_To += "1, "
-            sSQL_To += "#" & Today & "# ) "
+            sSQL_To += "#" & getGregDate(Today) & "# ) "
 
 
         End If
@@ -767,6 +770,13 @@ Public Class ucAccounts
                         MessageBox.Show(.strError)
                     End With
                     MessageBox.Show(sSQL_To)
+                    ' The withdrawal written above is taken back, so no half of the transfer stays.
+                    Using cmd As New Data.OleDb.OleDbCommand(" DELETE FROM T_TRANS WHERE TRNS_TRANS_NUM = ?", New Data.OleDb.OleDbConnection(curDB))
+                        cmd.Parameters.AddWithValue("?", iTransfer_num)
+                        cmd.Connection.Open()
+                        cmd.ExecuteNonQuery()
+                        cmd.Connection.Close()
+                    End Using
                     Exit Sub
                 End If
             End If
@@ -1035,7 +1045,7 @@ Public Class ucAccounts
             ddlt_From.DisplayMember = "BANK_NAME"
             ddlt_From.ValueMember = "INV_SEQ"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -1064,7 +1074,7 @@ Public Class ucAccounts
             ddlt_To.DisplayMember = "BANK_NAME"
             ddlt_To.ValueMember = "INV_SEQ"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

@@ -35,20 +35,19 @@ Public Class ucBrowser1
     Private Sub browser_Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs)
         Try
 
-            ' Every tab page must hold its WebBrowser as its first control; this and the toolbar
-            ' handlers cast Controls(0) and fail otherwise.
-            Dim webBrowser As WebBrowser = CType(tabControl1.TabPages(tabControl1.SelectedIndex).Controls(0), WebBrowser)
+            ' The caption and Tag go to the tab page that holds the browser that navigated.
+            Dim webBrowser As WebBrowser = CType(sender, WebBrowser)
             Dim document As HtmlDocument = webBrowser.Document
             Dim titleElements As HtmlElementCollection = document.GetElementsByTagName("title")
 
             If titleElements.Count > 0 Then
-                tabControl1.TabPages(tabControl1.SelectedIndex).Text = titleElements(0).InnerText
+                webBrowser.Parent.Text = titleElements(0).InnerText
             Else
-                tabControl1.TabPages(tabControl1.SelectedIndex).Text = TSTXT_ADDRESS.Text
+                webBrowser.Parent.Text = e.Url.ToString
             End If
             ' The address is kept in Tag so it can be shown again in the address box when the tab
             ' is reselected.
-            tabControl1.TabPages(tabControl1.SelectedIndex).Tag = TSTXT_ADDRESS.Text
+            webBrowser.Parent.Tag = e.Url.ToString
 
             frmParent.TS_LBL_MSG.Text = "جاهز"
         Catch ex As Exception
@@ -153,6 +152,7 @@ Public Class ucBrowser1
         Try
             Dim tp As TabPage = tabControl1.TabPages(tabControl1.SelectedIndex)
             tabControl1.TabPages.Remove(tp)
+            tp.Dispose()
         Catch ex As Exception
             displayExp(ex)
         End Try

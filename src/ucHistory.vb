@@ -243,6 +243,7 @@ Public Class ucHistory
                         ' The tab caption shows the date taken from PRC_DATE in the data, not the
                         ' picker's value.
                         strDisDate = displayDate(dataReader(0))
+                        row = row + 1
                     Else
                         row = row + 1
                     End If
@@ -322,6 +323,7 @@ Public Class ucHistory
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)
         End Try
+        If dataReader IsNot Nothing Then dataReader.Close()
     End Sub
 
     Private Sub lv_Arrows_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles lv_Arrows.Layout
@@ -432,10 +434,10 @@ Public Class ucHistory
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
-        ' EndUpdate sits after the Try so the list redraws even when the query throws, since the
-        ' Catch swallows the error silently.
+        If reader IsNot Nothing Then reader.Close()
+        ' EndUpdate sits after the Try so the list redraws even when the query throws.
         lv_Company.EndUpdate()
     End Sub
 
@@ -543,6 +545,7 @@ Public Class ucHistory
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)
         End Try
+        If dataReader IsNot Nothing Then dataReader.Close()
         lv_Company.EndUpdate()
     End Sub
     ''' <summary>

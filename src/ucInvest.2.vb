@@ -199,6 +199,7 @@ Partial Public Class ucInvest
             If catch_errors Then
                 Dim myDBerror As db.DBError = db.getDBError
                 MessageBox.Show(myDBerror.strError)
+                LV_SALES.EndUpdate()
                 Exit Sub
             End If
 
@@ -257,6 +258,7 @@ Partial Public Class ucInvest
             MessageBox.Show(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)
 
         End Try
+        If dr IsNot Nothing Then dr.Close()
         LV_SALES.EndUpdate()
 
 
@@ -522,7 +524,7 @@ Partial Public Class ucInvest
                 Load_MyArrows(sINV_SEQ)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

@@ -157,14 +157,14 @@ Partial Public Class ucInvest
 
         Try
             myDB.ExecuteStatement(sSQLi)
-            myDB.ExecuteStatement(sSQL)
-
-            ' Runs only after both deletes succeed. If either statement throws, the list is not
-            ' reloaded and no message is shown.
+            ' The purchase is deleted only when its sales were. A failure is shown, and the list
+            ' is reloaded either way.
+            If Not myDB.getDBErrorStatus Then myDB.ExecuteStatement(sSQL)
+            If myDB.getDBErrorStatus Then displayDBError(myDB.getDBError.strError, "")
             loadMyArrows()
 
         Catch e As Exception
-
+            displayDBError(e.Message, "")
         End Try
 
     End Sub

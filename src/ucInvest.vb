@@ -47,6 +47,7 @@ Partial Public Class ucInvest
             If db.getDBErrorStatus Then
                 Dim dbe As db.DBError = db.getDBError
                 MessageBox.Show(dbe.strError)
+                lv_InvAcc.EndUpdate()
                 Exit Sub
             End If
 
@@ -66,6 +67,7 @@ Partial Public Class ucInvest
 
                         ' i is the index of the item just added, because the list was cleared and
                         ' items are only added in this loop.
+                        lv_InvAcc.Items(i).UseItemStyleForSubItems = False
                         lv_InvAcc.Items(i).SubItems(2).BackColor = System.Drawing.Color.Khaki
                         i = i + 1
                     End While
@@ -97,6 +99,7 @@ Partial Public Class ucInvest
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbCrLf & ex.Source & vbCrLf & ex.StackTrace)
         End Try
+        If dr IsNot Nothing Then dr.Close()
 
         lv_InvAcc.EndUpdate()
 
@@ -135,11 +138,11 @@ Partial Public Class ucInvest
                     ' value below into the wrong list column.
                     sMyArrows(1) = row.Item(3)      'COMP_SYMBOL
                     sMyArrows(2) = row.Item(19)  'TICK_NAME
-                    sMyArrows(3) = row.Item(18)  'abbrev
+                    sMyArrows(3) = row.Item(18)  'inhand_qty
 
-                    sMyArrows(4) = FormatMoney(row.Item(5))     'COMP_SLC_NUMBER
-                    sMyArrows(5) = FormatMoney(row.Item(12))     'buy_price
-                    sMyArrows(6) = FormatMoney(row.Item(11))     'buy_comm
+                    sMyArrows(4) = FormatMoney(row.Item(5))     'buy_price
+                    sMyArrows(5) = FormatMoney(row.Item(12))     'buy_comm
+                    sMyArrows(6) = FormatMoney(row.Item(11))     'buy_amt
                     sMyArrows(7) = FormatMoney(row.Item(13))     'buy_total
                     sMyArrows(8) = FormatMoney(row.Item(20))     'prc_last
                     sMyArrows(9) = FormatMoney(row.Item(22))     'mkt_value

@@ -184,23 +184,26 @@ Public Class ucLoadStocks
         txt_Result.Text = txt_Result.Text.Replace("<script ", "")
         txt_Result.Text = txt_Result.Text.Replace("</script>", "")
 
-        ' read the html file ( string )
-        GetTableText(txt_Result.Text)
+        Try
+            ' read the html file ( string )
+            GetTableText(txt_Result.Text)
 
-        ' 1- read the main arrows companies
-        readArrowsLst()
+            ' 1- read the main arrows companies
+            readArrowsLst()
 
-        ' 2- load the indexes
-        ArrowsIndex()
+            ' 2- load the indexes
+            ArrowsIndex()
+        Finally
+            ' re-enable the buttons, also when the page could not be read
+            btnLoad.Enabled = True
+            btnLoadFile.Enabled = True
+        End Try
 
         ' cursor arrow
         System.Windows.Forms.Cursor.Current = Cursors.Default
         ' The save step runs last because saveDailyPrices reads the date that ArrowsIndex placed
         ' in txtDate.
         frmParent.TS_LBL_MSG.Text = "جاهز"
-        ' re-enable the buttons
-        btnLoad.Enabled = True
-        btnLoadFile.Enabled = True
 
         ' 3- save the details into database tables
         Save_Hist_ToDB()
@@ -885,6 +888,7 @@ Public Class ucLoadStocks
                             MessageBoxDefaultButton.Button1, _
                             MessageBoxOptions.RtlReading)
         Catch ex As Exception
+            sw.Close()
             MessageBox.Show("مشكله في انشاء الملف", "مشكله في الملف", _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Exclamation, _

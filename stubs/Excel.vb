@@ -132,13 +132,24 @@ Namespace Global.Excel
     End Class
 
     Public Class Font
+        Inherits Interior
         Public Property Name As String
         Public Property Size As Object
-        Public Property ColorIndex As Object
     End Class
 
     Public Class Interior
+        Private index As Object
+
+        ' Like Excel, a colour index that is not a number is refused.
         Public Property ColorIndex As Object
+            Get
+                Return index
+            End Get
+            Set(ByVal value As Object)
+                If Not IsNumeric(value) Then Throw New ArgumentException("Unable to set the ColorIndex property")
+                index = value
+            End Set
+        End Property
     End Class
 
 End Namespace

@@ -6,7 +6,8 @@ Public Class AccountsTests
 
     ''' <summary>
     ''' The account form refuses a missing account number and a balance that is not a number, adds
-    ''' a bank and a portfolio account, and shows and edits one with its opening date as saved.
+    ''' a bank and a portfolio account, and shows and edits one with its opening date as saved, the
+    ''' opening date too.
     ''' </summary>
     <Fact>
     Public Sub AccountFormAddsAndEditsAccountsWithItsChecks()
@@ -33,6 +34,7 @@ Public Class AccountsTests
                            UI.ClickRow(a.LV_ACCS, 0)
                            shown = a.txt_date.Value
                            a.txt_ACC_NUM.Text = "A2"
+                           a.txt_date.Value = New Date(2026, 11, 20)
                            UI.Ctl(Of ToolStripItem)(a, "TS_SAVERECORD").PerformClick()
                            a.TS_EXITWIN.PerformClick()
                        End Sub
@@ -40,6 +42,7 @@ Public Class AccountsTests
                    UI.Pump()
                    Assert.Equal({"يجب أدخال رقم المحفظه...", "يجب أدخال رقم في خانة الرصيد"}, UI.Messages)
                    Assert.Equal(New Date(2026, 11, 5), shown)
+                   Assert.Equal(New Date(2026, 11, 20), CDate(UI.Scalar("SELECT INV_START_DATE FROM T_INV_ACCOUNT WHERE INV_ACC_NUM = 'A2'")))
                    Assert.Equal({"A2=5,000.00", "P1=20,000.00"}, Balances(uc))
                    Assert.Equal("حساب أستثماري - محفظه", uc.LV_ACCOUNTS.Items(1).SubItems(2).Text)
                End Sub)
@@ -47,7 +50,8 @@ Public Class AccountsTests
 
     ''' <summary>
     ''' A deposit, a withdrawal (refused above the balance) and a transfer in two legs under one
-    ''' transfer number; amounts that are not a number or are zero are refused.
+    ''' transfer number; amounts that are not a number or are zero are refused. A transfer whose
+    ''' deposit leg fails leaves no withdrawal behind.
     ''' </summary>
     <Fact>
     Public Sub DepositWithdrawalAndTransferChangeTheBalances()
@@ -81,6 +85,13 @@ Public Class AccountsTests
                    ' The ledger: the opening row, then each movement with its running balance.
                    Dim ledger = UI.Ctl(Of ListView)(uc, "LV_TRANS").Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(4).Text & "|" & i.SubItems(5).Text & "|" & i.SubItems(7).Text).ToArray()
                    Assert.Equal({"1,000.00|0|1,000.00", "500.00|0|1,500.00", "0|300.00|1,200.00", "0|200.00|1,000.00"}, ledger)
+
+                   Call New db(sbModule.curDB).ExecuteStatement("CREATE TRIGGER T_NO_IN BEFORE INSERT ON T_TRANS WHEN NEW.TRNS_TYPE = '1' BEGIN SELECT RAISE(ABORT, 'read only'); END")
+                   uc.TSB_TRANSFER.PerformClick()
+                   uc.txtt_Amount.Text = "100"
+                   uc.TSB_SAVE.PerformClick()
+                   Assert.Contains("read only", UI.Messages(3))
+                   Assert.Equal(2L, CLng(UI.Scalar("SELECT COUNT(*) FROM T_TRANS WHERE TRNS_TRANS_STATUS = 'Y'")))
                End Sub)
     End Sub
 
@@ -153,11 +164,15 @@ Public Class AccountsTests
                End Sub)
     End Sub
 
-    ''' <summary>A failing query is shown to the user with the database's error.</summary>
+    ''' <summary>A failing query, or a transaction that cannot be read, is shown to the user.</summary>
     <Fact>
     Public Sub DatabaseFailureIsShown()
         UI.Run(Sub()
                    Dim main As frmArrows = UI.Main()
+                   Dim uc As ucAccounts = UI.AddAccounts(main, {"1", "B1", "100"})
+                   Call New db(sbModule.curDB).ExecuteStatement("INSERT INTO T_TRANS (TRNS_DT, TRNS_ACC_CD, TRNS_AMOUNT) VALUES (#12/14/2026#, 1, 50)")
+                   UI.ClickRow(uc.LV_ACCOUNTS, 0)
+                   Assert.Single(UI.Messages)
                    Call New db(sbModule.curDB).ExecuteStatement("DROP VIEW Q_ACCOUNTS_TRANS")
                    UI.AddAccounts(main, {"1", "B1", "100"})
                    Assert.Contains(UI.Messages, Function(m) m.Contains("Q_ACCOUNTS_TRANS"))

@@ -56,6 +56,23 @@ Public Class LoadStocksTests
                End Sub)
     End Sub
 
+    ''' <summary>A page that cannot be read leaves both load buttons on for another try.</summary>
+    <Fact>
+    Public Sub UnreadablePageLeavesTheLoadButtonsOn()
+        UI.StartSite()
+        Dim good() As Byte = File.ReadAllBytes(Page)
+        Try
+            File.WriteAllText(Page, "<html><body><table><tr><td>المؤشر العام</td></tr></table></body></html>")
+            UI.Run(Sub()
+                       Dim uc As ucLoadStocks = UI.Screen(Of ucLoadStocks)(UI.Main(), 2)
+                       Assert.ThrowsAny(Of Exception)(Sub() uc.btnLoad.PerformClick())
+                       Assert.True(uc.btnLoad.Enabled And uc.btnLoadFile.Enabled)
+                   End Sub)
+        Finally
+            File.WriteAllBytes(Page, good)
+        End Try
+    End Sub
+
     ''' <summary>A saved page gives the same list and index, and nothing is saved.</summary>
     <Fact>
     Public Sub LoadFileListsASavedPageWithoutSaving()

@@ -112,11 +112,16 @@ Public Class PortfolioTests
                            s.BTN_SAVE.PerformClick()
                            s.TXT_QTY.Text = "40"
                            s.BTN_SAVE.PerformClick()
+                           ' A second sale without clicking the holding again is held to the 60 left.
+                           s.TXT_QTY.Text = "70"
+                           s.TXT_PRICE.Text = "60"
+                           s.BTN_SAVE.PerformClick()
                            s.btnExit.PerformClick()
                        End Sub
                    inv.TSB_SALE.PerformClick()
                    UI.Pump()
-                   Assert.Equal({"عدد الأسهم المملوكه 100 فقط، الرجاء أدخال رقم يساوي أو أقل من عدد الأسهم المملوكه...", "لقد تمت عملية البيع بنجاح..."}, UI.Messages)
+                   Assert.Equal({"عدد الأسهم المملوكه 100 فقط، الرجاء أدخال رقم يساوي أو أقل من عدد الأسهم المملوكه...", "لقد تمت عملية البيع بنجاح...",
+                                 "عدد الأسهم المملوكه 60 فقط، الرجاء أدخال رقم يساوي أو أقل من عدد الأسهم المملوكه..."}, UI.Messages)
                    ' Held 60 at 50 with 60% of the 12.00 buy commission; sold 40 x 60 less 12.00.
                    Assert.Equal(60D, Figure("SELECT CI_INHAND_QTY FROM Q_MYARROWS"))
                    Assert.Equal(3007.2D, Figure("SELECT CUR_BUY_TOTAL FROM Q_MYARROWS"))
@@ -128,6 +133,7 @@ Public Class PortfolioTests
                    Assert.Equal("60", inv.lv_myArrows.Items(0).SubItems(3).Text)
 
                    UI.Messages.Clear()
+                   Dim salesAfterDelete As Integer = -1
                    UI.Handlers(GetType(frmSale)) =
                        Sub(f)
                            Dim s As frmSale = CType(f, frmSale)
@@ -146,18 +152,23 @@ Public Class PortfolioTests
                            PickHolding(s, "1010")
                            UI.ClickRow(s.LV_SALE, 0)
                            s.BTN_DELETE.PerformClick()
+                           salesAfterDelete = s.LV_SALE.Items.Count
                            s.btnExit.PerformClick()
                        End Sub
                    inv.TSB_SALE.PerformClick()
                    UI.Pump()
                    Assert.Equal({"لقد تمت عملية البيع بنجاح...", "خطأ في أدخال البيانات، الرجاء تعديل الخطأ ثم المحاوله من جديد"}, UI.Messages)
                    Assert.Equal(0L, CLng(UI.Scalar("SELECT COUNT(*) FROM T_XSALINFO")))
+                   Assert.Equal(0, salesAfterDelete)
                    Assert.Equal("100", inv.lv_myArrows.Items(0).SubItems(3).Text)
                    Assert.Equal("4,988.00", inv.lv_InvAcc.Items(0).SubItems(4).Text)
                End Sub)
     End Sub
 
-    ''' <summary>Deleting a purchase (answered Yes) deletes its sales too and restores the buying power.</summary>
+    ''' <summary>
+    ''' Deleting a purchase (answered Yes) deletes its sales too and restores the buying power; when
+    ''' its sales cannot be deleted, the purchase stays and the failure is shown.
+    ''' </summary>
     <Fact>
     Public Sub DeleteAPurchaseWithItsSales()
         UI.Run(Sub()
@@ -165,6 +176,13 @@ Public Class PortfolioTests
                    Dim inv As ucInvest = Portfolio(main)
                    Buy(inv, "1010", "100", "50")
                    Sell(inv, "1010", "40", "60")
+                   Call New db(sbModule.curDB).ExecuteStatement("CREATE TRIGGER T_KEEP BEFORE DELETE ON T_XSALINFO BEGIN SELECT RAISE(ABORT, 'read only'); END")
+                   UI.ClickRow(inv.lv_myArrows, 0)
+                   UI.Answers.Enqueue(DialogResult.Yes)
+                   inv.TSB_DELETE.PerformClick()
+                   Assert.Equal("خطأ في أدخال البيانات، الرجاء تعديل الخطأ ثم المحاوله من جديد", UI.Messages.Last())
+                   Assert.Equal(1L, CLng(UI.Scalar("SELECT COUNT(*) FROM T_XBUYINFO")))
+                   Call New db(sbModule.curDB).ExecuteStatement("DROP TRIGGER T_KEEP")
                    UI.ClickRow(inv.lv_myArrows, 0)
                    UI.Answers.Enqueue(DialogResult.Yes)
                    inv.TSB_DELETE.PerformClick()
@@ -217,6 +235,12 @@ Public Class PortfolioTests
                    ' Both over the shares still held: (5,425 - 5,012) / 5,425.
                    Assert.Equal({"7.61%", "7.61%"}, {inv.XTXT_PROFITLOSS_RATE.Text, inv.XTXT_CURINV_PROFLOSS.Text})
                    Assert.Equal({"لقد تمت عملية البيع بنجاح..."}, UI.Messages)
+
+                   ' A failing query is shown, and the account list is not left frozen.
+                   Call New db(sbModule.curDB).ExecuteStatement("DROP VIEW Q_BALANCE")
+                   inv = UI.Screen(Of ucInvest)(main, 4)
+                   Assert.Contains(UI.Messages, Function(m) m.Contains("Q_BALANCE"))
+                   Assert.False(UI.Updating(inv.lv_InvAcc))
                End Sub)
     End Sub
 
@@ -253,7 +277,7 @@ Public Class PortfolioTests
                    UI.Pump()
                    Assert.Equal(2, UI.Messages.Count)
                    ' The list is not left frozen by the day without prices.
-                   Assert.False(Convert.ToBoolean(GetType(ListView).GetField("updating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(h.lv_Company)))
+                   Assert.False(UI.Updating(h.lv_Company))
                    h.tab_history.SelectedIndex = 0
                    h.dtp_date.Value = New Date(2026, 12, 15)
                    h.tab_history.SelectedIndex = 1

@@ -5,16 +5,20 @@ Imports System.Threading
 Public Class ScreensTests
     ''' <summary>
     ''' Beside the seeded main categories, a main category and a sub category under one are added
-    ''' and the sub category edited; the accounts screen then lists the income ones (Q_CAT).
+    ''' and the sub category edited; the accounts screen then lists the income ones (Q_CAT). They are
+    ''' saved on a day-first system with today's date; a new one, chosen main and then sub again,
+    ''' goes under a main category with no budget of its own.
     ''' </summary>
     <Fact>
     Public Sub CategoriesAreAddedAndEdited()
         UI.Run(Sub()
                    Dim main As frmArrows = UI.Main()
+                   Dim subReady As Boolean
                    UI.Handlers(GetType(frmCategory)) =
                        Sub(f)
                            Dim c As frmCategory = CType(f, frmCategory)
                            Dim save As ToolStripItem = UI.Ctl(Of ToolStripItem)(c, "SAVE_RECORD")
+                           Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
                            c.ADD_RECORD.PerformClick()
                            c.rb_mainCategory.Checked = True
                            c.ddl_CAT_DESC.Text = "استثمار"
@@ -28,14 +32,25 @@ Public Class ScreensTests
                            c.lv_cat.Items(1).Selected = True
                            c.txt_CAT_SUBDESC.Text = "راتب"
                            save.PerformClick()
+                           c.lv_cat.Items(1).Selected = True
+                           c.ADD_RECORD.PerformClick()
+                           c.rb_mainCategory.Checked = True
+                           c.rb_subCategory.Checked = True
+                           subReady = c.txt_CAT_SUBDESC.Enabled And c.ddl_CAT_DESC.DropDownStyle = ComboBoxStyle.DropDownList
+                           c.txt_CAT_SUBDESC.Text = "مكافأة"
+                           save.PerformClick()
+                           Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
                            UI.Ctl(Of ToolStripItem)(c, "EXIT_WINDOW").PerformClick()
                        End Sub
                    main.updateMain(7)
                    Assert.Equal("1", UI.Scalar("SELECT CAT_TYPE FROM T_CATEGORY WHERE CAT_DESC = 'استثمار' AND CAT_PARENT = 0"))
                    Assert.Equal("راتب", UI.Scalar("SELECT CAT_DESC FROM T_CATEGORY WHERE CAT_PARENT = 1"))
-                   Assert.Equal(5000D, CDec(UI.Scalar("SELECT CAT_BUDGET FROM T_CATEGORY WHERE CAT_PARENT = 1")))
+                   Assert.Equal(5000D, CDec(UI.Scalar("SELECT CAT_BUDGET FROM T_CATEGORY WHERE CAT_DESC = 'راتب'")))
+                   Assert.Equal(Today, CDate(UI.Scalar("SELECT CAT_EDIT_DT FROM T_CATEGORY WHERE CAT_DESC = 'استثمار'")))
+                   Assert.True(subReady)
+                   Assert.Equal("0|0", String.Join("|", UI.Scalar("SELECT CAT_BUDGET FROM T_CATEGORY WHERE CAT_DESC = 'مكافأة'"), UI.Scalar("SELECT COUNT(*) FROM T_CATEGORY WHERE CAT_DESC = 'مكافأة' AND CAT_PARENT = 0")))
                    Dim uc As ucAccounts = UI.AddAccounts(main, {"1", "B1", "100"})
-                   Assert.Equal({"استثمار", "دخل", "راتب"}, uc.ddld_cat.Items.Cast(Of Object).Select(Function(i) uc.ddld_cat.GetItemText(i)).ToArray())
+                   Assert.Equal({"استثمار", "دخل", "راتب", "مكافأة"}, uc.ddld_cat.Items.Cast(Of Object).Select(Function(i) uc.ddld_cat.GetItemText(i)).ToArray())
                    Assert.Empty(UI.Messages)
                End Sub)
     End Sub

@@ -162,6 +162,11 @@ Public Class UI
         Pump()
     End Sub
 
+    ''' <summary>Whether a list is still between BeginUpdate and EndUpdate, so that it does not repaint.</summary>
+    Public Shared Function Updating(ByVal lv As ListView) As Boolean
+        Return CBool(GetType(ListView).GetField("updating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(lv))
+    End Function
+
     ''' <summary>One value read back through the program's own database class.</summary>
     Public Shared Function Scalar(ByVal sql As String) As Object
         Return New db(sbModule.curDB).ExecuteDataScalar(sql)
