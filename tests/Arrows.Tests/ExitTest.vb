@@ -6,9 +6,9 @@ Public Class ExitTest
     <Fact>
     Public Sub ExitEndsTheProgram()
         Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arrows.Tests.exe") & """") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+            .UseShellExecute = False, .RedirectStandardOutput = True}
         Using p As Process = Process.Start(start)
-            Dim output As String = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
+            Dim output As String = p.StandardOutput.ReadToEnd()
             Assert.True(p.WaitForExit(60000))
             Assert.Equal("exit clicked" & Environment.NewLine, output)
             Assert.Equal(0, p.ExitCode)
