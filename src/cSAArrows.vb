@@ -10,12 +10,6 @@ Public Class cSAArrows
     ''' </summary>
     Public Shared Function getArrowsDate(Optional ByVal sDate As String = "", Optional ByVal sFormat As String = "") As String
 
-        Dim str1 As String
-        Dim date1 As Date
-        Dim date2 As Date
-
-        str1 = ""
-
         If String.IsNullOrEmpty(sFormat) Then
             ' In a custom format the slash means the culture's date separator, so the output may
             ' not contain literal slashes.
@@ -23,15 +17,10 @@ Public Class cSAArrows
         End If
 
         If String.IsNullOrEmpty(sDate) Then
-            date2 = Now
-            date1 = date2.Date
-            str1 = date1.ToString(sFormat)
+            getArrowsDate = Now.Date.ToString(sFormat)
         Else
-            date1 = Convert.ToDateTime(sDate)
-            str1 = date1.ToString(sFormat)
+            getArrowsDate = Convert.ToDateTime(sDate).ToString(sFormat)
         End If
-
-        getArrowsDate = str1
 
     End Function
 
@@ -40,7 +29,7 @@ Public Class cSAArrows
      ''' gives "1,234.50%", -0.5 gives "-0.50%" and 0.05 gives "0.05%".
      ''' </summary>
      Public Shared Function fixPCT(ByVal decAmount As Decimal) As String
-        fixPCT = Convert.ToDecimal(decAmount).ToString("#,#0.00;-#,#0.00") & "%"
+        fixPCT = decAmount.ToString("#,#0.00;-#,#0.00") & "%"
     End Function
 
 
@@ -51,47 +40,46 @@ Public Class cSAArrows
     Public Shared Function ExportListViewToExcel(ByVal MyListView As ListView) As String
 
         Dim xApp As New Excel.ApplicationClass
-        Dim level As Int16
+        Dim nextColorIndex As Int16
         Dim iCount As Int16
 
-        Dim ccc As Integer
-        Dim Row As Int16
-        Dim bookNew As Boolean
+        Dim letterIndex As Integer
+        Dim iCol As Int16
         Dim colorCodeBG As Boolean
         Dim sFirstLetter As String
         Dim colorCodeFG As Boolean
         Dim vals As New System.Collections.Hashtable
         Dim li As ListViewItem
         Dim sBGColor, sFGColor As String
-        Dim ie As Exception
+        Dim ex As Exception
 
-        level = 1
-        bookNew = True
+        nextColorIndex = 1
+        colorCodeBG = True
         colorCodeFG = True
 
         xApp.Visible = True
         xApp.Workbooks.Add()
         xApp.Worksheets(1).Select()
         xApp.Sheets(1).Name = "المحفظه"
-        For Row = 0 To MyListView.Columns.Count - 1
+        For iCol = 0 To MyListView.Columns.Count - 1
             ' Indexes above 254 are refused, so at most 255 columns are written.
-            If Row > 254 Then
+            If iCol > 254 Then
                 MsgBox("Too many Colums added")
                 Exit For
             Else
-                ' Splits the index into a letter (Row mod 26) and a prefix count (Row \ 26). Row
-                ' 27 gives "ab" and Row 254 gives "iu". Excel accepts lowercase addresses.
-                ccc = Row
+                ' Splits the index into a letter (iCol mod 26) and a prefix count (iCol \ 26). iCol
+                ' 27 gives "ab" and iCol 254 gives "iu". Excel accepts lowercase addresses.
+                letterIndex = iCol
                 iCount = 0
-                While ccc > 25
-                    ccc = ccc - 26
+                While letterIndex > 25
+                    letterIndex = letterIndex - 26
                     iCount = iCount + 1
                 End While
-                sFirstLetter = Chr(97 + ccc)
+                sFirstLetter = Chr(97 + letterIndex)
                 If iCount > 0 Then
                     sFirstLetter = Chr(96 + iCount) & sFirstLetter
                 End If
-                xApp.Range(sFirstLetter & 1).Value = MyListView.Columns(Row).Text
+                xApp.Range(sFirstLetter & 1).Value = MyListView.Columns(iCol).Text
                 xApp.Range(sFirstLetter & 1).Font.Name = MyListView.Font.Name
                 xApp.Range(sFirstLetter & 1).Font.Size = MyListView.Font.Size
             End If
@@ -102,60 +90,60 @@ Public Class cSAArrows
         For Each li In MyListView.Items
 
             ' SubItems(0) is the item's own text, so the item text fills the first column.
-            For Row = 0 To li.SubItems.Count - 1
-                If Row > 254 Then
+            For iCol = 0 To li.SubItems.Count - 1
+                If iCol > 254 Then
                     MsgBox("Too many Colums added")
                     Exit For
                 Else
-                    ccc = Row
+                    letterIndex = iCol
                     iCount = 0
-                    While ccc > 25
-                        ccc = ccc - 26
+                    While letterIndex > 25
+                        letterIndex = letterIndex - 26
                         iCount = iCount + 1
                     End While
-                    sFirstLetter = Chr(97 + ccc)
+                    sFirstLetter = Chr(97 + letterIndex)
                     If iCount > 0 Then
                         sFirstLetter = Chr(96 + iCount) & sFirstLetter
                     End If
-                    xApp.Range(sFirstLetter & CStr(irow)).Value = li.SubItems(Row).Text
-                    xApp.Range(sFirstLetter & CStr(irow)).Font.Name = li.Font.Name
-                    xApp.Range(sFirstLetter & CStr(irow)).Font.Size = li.Font.Size
+                    xApp.Range(sFirstLetter & irow).Value = li.SubItems(iCol).Text
+                    xApp.Range(sFirstLetter & irow).Font.Name = li.Font.Name
+                    xApp.Range(sFirstLetter & irow).Font.Size = li.Font.Size
                     colorCodeFG = False
-                    bookNew = False
+                    colorCodeBG = False
                     Try
                         ' Each distinct colour, keyed by its ToString text, gets one slot in the
                         ' workbook palette. A missing key returns Nothing, so an empty string
                         ' marks a colour not yet registered.
                         sBGColor = Convert.ToString(vals.Item(li.BackColor.ToString))
                         If sBGColor = "" Then
-                            bookNew = True
+                            colorCodeBG = True
                         End If
 
                         sFGColor = Convert.ToString(vals.Item(li.ForeColor.ToString))
                         If sFGColor = "" Then
                             colorCodeFG = True
                         End If
-                    Catch ie
+                    Catch ex
                         colorCodeFG = False
-                        bookNew = False
+                        colorCodeBG = False
                     End Try
                     ' Only palette slots 1 to 39 are handed out. An opaque white background
                     ' (ToArgb -1) registers neither colour.
-                    If level < 40 And (colorCodeFG Or bookNew) And li.BackColor.ToArgb <> -1 Then
-                        If bookNew = True Then
-                            vals.Add(li.BackColor.ToString, level)
-                            xApp.Workbooks(1).Colors(level) = RGB(li.BackColor.R, li.BackColor.G, li.BackColor.B)
-                            level = level + 1
+                    If nextColorIndex < 40 And (colorCodeFG Or colorCodeBG) And li.BackColor.ToArgb <> -1 Then
+                        If colorCodeBG = True Then
+                            vals.Add(li.BackColor.ToString, nextColorIndex)
+                            xApp.Workbooks(1).Colors(nextColorIndex) = RGB(li.BackColor.R, li.BackColor.G, li.BackColor.B)
+                            nextColorIndex = nextColorIndex + 1
                         End If
                         If colorCodeFG = True Then
-                            vals.Add(li.ForeColor.ToString, level)
-                            xApp.Workbooks(1).Colors(level) = RGB(li.ForeColor.R, li.ForeColor.G, li.ForeColor.B)
-                            level = level + 1
+                            vals.Add(li.ForeColor.ToString, nextColorIndex)
+                            xApp.Workbooks(1).Colors(nextColorIndex) = RGB(li.ForeColor.R, li.ForeColor.G, li.ForeColor.B)
+                            nextColorIndex = nextColorIndex + 1
                         End If
                     End If
                     ' The row colours are set on the whole row once for every subitem. A colour with
                     ' no palette entry leaves the row's colour as it is.
-                    xApp.Rows(CStr(irow) & ":" & CStr(irow)).select()
+                    xApp.Rows(irow & ":" & irow).select()
                     If vals.ContainsKey(li.BackColor.ToString) Then xApp.Selection.Interior.ColorIndex = vals.Item(li.BackColor.ToString)
                     If vals.ContainsKey(li.ForeColor.ToString) Then xApp.Selection.Font.ColorIndex = vals.Item(li.ForeColor.ToString)
                 End If

@@ -10,9 +10,9 @@ Public Class myUtils
         Else
             If dtFormat = String.Empty Then
                 ' The text is parsed with the current culture, and unparseable text throws.
-                sDateTime = CType(Convert.ToDateTime(sDT), Date).ToString(sFormat)
+                sDateTime = Convert.ToDateTime(sDT).ToString(sFormat)
             Else
-                sDateTime = CType(Convert.ToDateTime(sDT), Date).ToString(dtFormat)
+                sDateTime = Convert.ToDateTime(sDT).ToString(dtFormat)
             End If
             Return sDateTime
         End If

@@ -180,7 +180,7 @@ Module sbModule
         Dim myCI As New System.Globalization.CultureInfo("en-US")
         Dim myWorkingDate As String = String.Empty
         Try
-            myWorkingDate = Convert.ToDateTime(d).ToString("MM/dd/yyyy", myCI.DateTimeFormat)
+            myWorkingDate = d.ToString("MM/dd/yyyy", myCI.DateTimeFormat)
         Catch e As System.Exception
             MsgBox(e.Message & vbNewLine & vbNewLine & e.Source & vbNewLine & vbNewLine & e.StackTrace)
             Return String.Empty
@@ -199,7 +199,7 @@ Module sbModule
             sFormat = "MM/dd/yyyy"
         End If
         Try
-            myWorkingDate = Convert.ToDateTime(dDate).ToString(sFormat, myCI.DateTimeFormat)
+            myWorkingDate = dDate.ToString(sFormat, myCI.DateTimeFormat)
         Catch e As System.Exception
             MsgBox(e.Message & vbNewLine & vbNewLine & e.Source & vbNewLine & vbNewLine & e.StackTrace & vbNewLine & vbNewLine & "dDate: " & dDate & vbNewLine & "sFormat: " & sFormat, , "AAAASSSS")
             Return String.Empty

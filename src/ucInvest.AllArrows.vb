@@ -281,13 +281,13 @@ Partial Public Class ucInvest
     End Sub
 
     Private Sub Load_All_Arrows()
-        Dim myAcc1 As clsMYARROWS = New clsMYARROWS("", "")
+        Dim cArrows As clsMYARROWS = New clsMYARROWS("", "")
         ' Indexes 0 to 16 match the 17 data columns of lv_AllArrows_header. Index 17 is never
         ' assigned and lines up with the trailing blank column.
         Dim field(17) As String
         Dim table As System.Data.DataTable = Nothing
         Dim iRowNumber As Integer = 0
-        Dim mybackcolor As Color = Drawing.Color.Green
+        Dim myforecolor As Color = Drawing.Color.Green
         Dim sAccount As String = ""
         ' Reading SelectedValue can fail while the combo is still being bound. The empty Catch
         ' leaves sAccount empty, and the line below turns that into 0.
@@ -300,34 +300,34 @@ Partial Public Class ucInvest
         End Try
         ' 0 is the value of the "all accounts" row that LOAD_DDL_T2ACCOUNTS inserts. It is used
         ' when the combo has no value, reading SelectedValue throws, or the value is not numeric.
-        If Not IsNumeric(sAccount) Then sAccount = CStr(0)
+        If Not IsNumeric(sAccount) Then sAccount = "0"
 
-        Dim myAcc2 As clsAccounts = New clsAccounts(sAccount, True)
+        Dim cAccount As clsAccounts = New clsAccounts(sAccount, True)
 
         Try
-            table = myAcc1.getAllMYARROWS(CInt(sAccount), False)
+            table = cArrows.getAllMYARROWS(CInt(sAccount), False)
 
-            XTXT_ORIG_BALANCE.Text = FormatMoney(CStr(myAcc2.مجموع_الاستثمارات))
-            XTXT_LAST_BALANCE.Text = FormatMoney(CStr(myAcc2.القوه_الشرائيه))
-            XTXT_PROFITLOSS_AMT.Text = FormatMoney(CStr(myAcc2.مجموع_مبلغ_الارباح))
-            XTXT_PROFITLOSS_RATE.Text = cSAArrows.fixPCT(myAcc2.مجموع_نسبة_الارباح)
-            XTXT_CURINVEST_AMT.Text = FormatMoney(CStr(myAcc2.مبلغ_الاستثمار_الحالي))
-            XTXT_CURINVEST_MARKET_AMT.Text = FormatMoney(CStr(myAcc2.القيمه_السوقيه_للاستثمار))
-            XTXT_CURINV_PROFLOSS.Text = cSAArrows.fixPCT(myAcc2.نسبة_رخ_الاستثمار_الحالي)
+            XTXT_ORIG_BALANCE.Text = FormatMoney(CStr(cAccount.مجموع_الاستثمارات))
+            XTXT_LAST_BALANCE.Text = FormatMoney(CStr(cAccount.القوه_الشرائيه))
+            XTXT_PROFITLOSS_AMT.Text = FormatMoney(CStr(cAccount.مجموع_مبلغ_الارباح))
+            XTXT_PROFITLOSS_RATE.Text = cSAArrows.fixPCT(cAccount.مجموع_نسبة_الارباح)
+            XTXT_CURINVEST_AMT.Text = FormatMoney(CStr(cAccount.مبلغ_الاستثمار_الحالي))
+            XTXT_CURINVEST_MARKET_AMT.Text = FormatMoney(CStr(cAccount.القيمه_السوقيه_للاستثمار))
+            XTXT_CURINV_PROFLOSS.Text = cSAArrows.fixPCT(cAccount.نسبة_رخ_الاستثمار_الحالي)
 
             ' All seven summary boxes share one colour: red when total profit is negative, green
             ' otherwise, including zero.
-            If myAcc2.مجموع_مبلغ_الارباح < 0 Then
-                mybackcolor = System.Drawing.Color.Red
+            If cAccount.مجموع_مبلغ_الارباح < 0 Then
+                myforecolor = System.Drawing.Color.Red
             End If
 
-            XTXT_ORIG_BALANCE.ForeColor = mybackcolor
-            XTXT_LAST_BALANCE.ForeColor = mybackcolor
-            XTXT_PROFITLOSS_AMT.ForeColor = mybackcolor
-            XTXT_PROFITLOSS_RATE.ForeColor = mybackcolor
-            XTXT_CURINVEST_AMT.ForeColor = mybackcolor
-            XTXT_CURINVEST_MARKET_AMT.ForeColor = mybackcolor
-            XTXT_CURINV_PROFLOSS.ForeColor = mybackcolor
+            XTXT_ORIG_BALANCE.ForeColor = myforecolor
+            XTXT_LAST_BALANCE.ForeColor = myforecolor
+            XTXT_PROFITLOSS_AMT.ForeColor = myforecolor
+            XTXT_PROFITLOSS_RATE.ForeColor = myforecolor
+            XTXT_CURINVEST_AMT.ForeColor = myforecolor
+            XTXT_CURINVEST_MARKET_AMT.ForeColor = myforecolor
+            XTXT_CURINV_PROFLOSS.ForeColor = myforecolor
 
             If Not table Is Nothing Then
 

@@ -125,7 +125,7 @@ Partial Public Class ucInvest
                         MessageBoxButtons.YesNo, _
                         MessageBoxIcon.Question, _
                         MessageBoxDefaultButton.Button2, _
-                        CType(MessageBoxOptions.RightAlign, MessageBoxOptions), _
+                        MessageBoxOptions.RightAlign, _
                         False)
             If myMSG = DialogResult.Yes Then
                 ' The selected item's text is passed as the purchase sequence.

@@ -30,7 +30,7 @@ Public Class ucLoadStocks
         Sub GetClassID(ByRef pClassID As Guid)
         <PreserveSig()> Function IsDirty() As Integer
         <PreserveSig()> Function Load(ByVal pstm As System.Runtime.InteropServices.ComTypes.IStream) As Integer
-        <PreserveSig()> Function Save(ByVal pstm As System.Runtime.InteropServices.ComTypes.IStream, ByVal ByValfClearDirty As Boolean) As Integer
+        <PreserveSig()> Function Save(ByVal pstm As System.Runtime.InteropServices.ComTypes.IStream, ByVal fClearDirty As Boolean) As Integer
         <PreserveSig()> Function GetSizeMax(<[In](), Out(), MarshalAs(UnmanagedType.U8)> ByRef pcbSize As Long) As Integer
         <PreserveSig()> Function InitNew() As Integer
     End Interface
@@ -173,7 +173,7 @@ Public Class ucLoadStocks
         frmParent.TS_LBL_MSG.Text = "الأتصال بالشبكه و تحميل بيانات الشركات ..."
         ' The raw page text stays in txt_Result for the whole run because updateSymbol searches it
         ' while rows are built.
-        txt_Result.Text = Fun(Trim(ddl_FileName.Text))
+        txt_Result.Text = readPageBody(Trim(ddl_FileName.Text))
 
         frmParent.TS_LBL_MSG.Text = "تجهيز الملف للعرض ..."
         ' Only these exact spellings of the script tag markers are removed before the page is
@@ -290,9 +290,10 @@ Public Class ucLoadStocks
             txtChngRate.Text = ""
             txtDate.Text = ""
 
-            ' The chosen file path goes through the same Fun call as the web address. Unlike the
-            ' web path, this one does not strip script tags and does not write to the database.
-            txt_Result.Text = Fun(Trim(ddl_FileName.Text))
+            ' The chosen file path goes through the same readPageBody call as the web address.
+            ' Unlike the web path, this one does not strip script tags and does not write to the
+            ' database.
+            txt_Result.Text = readPageBody(Trim(ddl_FileName.Text))
 
             ' read the html file ( string )
             GetTableText(txt_Result.Text)
@@ -305,7 +306,7 @@ Public Class ucLoadStocks
 
         End If
     End Sub
-    Public Function Fun(ByVal strURL As String) As String
+    Public Function readPageBody(ByVal strURL As String) As String
         ' DESCRIPTION: open the URL into browser 
         ' read the URL
         ' wait until the document status becomes complete.
@@ -568,9 +569,9 @@ Public Class ucLoadStocks
         iRowColor = 0
         Dim bFoundSector As Boolean = False
 
-        Dim strKKey As String
+        Dim strKey As String
 
-        strKKey = Trim(Mid(lstResults.Items(iIndex), 6))
+        strKey = Trim(Mid(lstResults.Items(iIndex), 6))
 
         ' insert the first sector row
         arr(0) = ""
@@ -599,7 +600,7 @@ Public Class ucLoadStocks
         ' initiate symbol code
         Dim intSymbolPos As Integer = 0
         Dim strSymbol As String = ""
-        Do While (strKKey.Length > 0)
+        Do While (strKey.Length > 0)
             ' -------------------------------------------------------------------------------
             ' detect if there is an arrow pointer or not
             arr(0) = updateSymbol(intSymbolPos)
@@ -628,25 +629,22 @@ Public Class ucLoadStocks
             ElseIf (arr(3) = 0) Then
             End If
             iIndex += 14
-            strKKey = Trim(Mid(lstResults.Items(iIndex), 6))
+            strKey = Trim(Mid(lstResults.Items(iIndex), 6))
 
             ' Only these seven names are recognised as sector headers. Any other header text is
             ' read as a company name, with the cells after it taken as its figures.
-            If strKKey.Equals("الصناعة") Or _
-                strKKey.Equals("الاسمنت") Or _
-                strKKey.Equals("الخدمات") Or _
-                strKKey.Equals("الكهرباء") Or _
-                strKKey.Equals("الاتصالات") Or _
-                strKKey.Equals("التأمين") Or _
-                strKKey.Equals("الزراعة") Then
+            If strKey.Equals("الصناعة") Or _
+                strKey.Equals("الاسمنت") Or _
+                strKey.Equals("الخدمات") Or _
+                strKey.Equals("الكهرباء") Or _
+                strKey.Equals("الاتصالات") Or _
+                strKey.Equals("التأمين") Or _
+                strKey.Equals("الزراعة") Then
                 ' Skips the three header cells, so iIndex points at the next company's name cell
                 ' again.
                 iIndex += 3
 
-                Dim mySwitch As String
-                mySwitch = strKKey
-
-                Select Case (mySwitch)
+                Select Case (strKey)
                     Case "الصناعة"
                         arr(0) = ""
                         arr(1) = "الصناعة"

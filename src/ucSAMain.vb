@@ -29,7 +29,7 @@ Public Class ucSAMain
     Private Function fill_main() As String
         Dim info As String = ""
         Dim ci As New System.Globalization.CultureInfo("ar-SA")
-        Dim cArrows As New clsAPPCONFIG("", CStr(1))
+        Dim cArrows As New clsAPPCONFIG("", "1")
 
         ' Hard way: you have to define a HTML string and print everything 
         info += "<html dir=rtl>" & vbCrLf
