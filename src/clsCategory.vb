@@ -54,14 +54,14 @@ Public Class clsCategory
     Public Function getCategoryNumber() As String
         Dim sqlStr As String = " SELECT MAX(CAT_CD) AS MAXCATCD FROM T_CATEGORY "
 
-        Dim CatseNo As String = String.Empty
+        Dim maxCatNo As String = String.Empty
 
         dtTemp = executeSQL(sqlStr)
 
         If (dtTemp IsNot Nothing) Then
-            CatseNo = db.FixDBNull(dtTemp.Rows(0).Item("MAXCATCD"), "")
+            maxCatNo = db.FixDBNull(dtTemp.Rows(0).Item("MAXCATCD"), "")
         End If
-        Return CatseNo
+        Return maxCatNo
 
     End Function
 End Class

@@ -561,7 +561,6 @@ Public Class frmBuy
         Dim selPriceItem As ListViewItem
         selPriceItem = getSelectedItem(LV_ARROWS)
         If Not selPriceItem Is Nothing Then
-            Dim s As String = selPriceItem.Text
             ' Copies the formatted last price into the price box, which triggers calcInfo through
             ' TextChanged.
             txt_price.Text = selPriceItem.SubItems(3).Text

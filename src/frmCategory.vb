@@ -290,9 +290,7 @@ Public Class frmCategory
 
         getFrequency = ""
 
-        Dim sCord As String = sFreq
-
-        Select Case sCord
+        Select Case sFreq
             Case "1"
                 getFrequency = "شهري"
             Case "2"

@@ -504,9 +504,9 @@ Public Class frmSale
 
         Dim i As Integer = 0
         Dim dt As DataTable = Nothing
-        Dim myBrush As System.Drawing.Color
-        Dim myBrush2 As System.Drawing.Color
-        Dim myBrush3 As System.Drawing.Color
+        Dim marketBackColor As System.Drawing.Color
+        Dim buyBackColor As System.Drawing.Color
+        Dim saleBackColor As System.Drawing.Color
 
         Try
             ' The account key must convert to an integer. The default "0" is used when no account
@@ -516,9 +516,9 @@ Public Class frmSale
                 LV_MYARROWS.Items.Clear()
 
                 '' Set the color 
-                myBrush = System.Drawing.Color.SkyBlue
-                myBrush2 = System.Drawing.Color.LemonChiffon
-                myBrush3 = System.Drawing.Color.Khaki
+                marketBackColor = System.Drawing.Color.SkyBlue
+                buyBackColor = System.Drawing.Color.LemonChiffon
+                saleBackColor = System.Drawing.Color.Khaki
 
                 For Each dr As DataRow In dt.Rows
                     arrayNames(0) = CStr(dr("BI_BUY_SEQ"))
@@ -546,24 +546,24 @@ Public Class frmSale
                     ' order.
                     LV_MYARROWS.Items(i).UseItemStyleForSubItems = False
 
-                    LV_MYARROWS.Items(i).SubItems(1).BackColor = myBrush2
-                    LV_MYARROWS.Items(i).SubItems(2).BackColor = myBrush2
-                    LV_MYARROWS.Items(i).SubItems(3).BackColor = myBrush2
-                    LV_MYARROWS.Items(i).SubItems(4).BackColor = myBrush2
-                    LV_MYARROWS.Items(i).SubItems(5).BackColor = myBrush2
-                    LV_MYARROWS.Items(i).SubItems(6).BackColor = myBrush2
-                    LV_MYARROWS.Items(i).SubItems(7).BackColor = myBrush2
+                    LV_MYARROWS.Items(i).SubItems(1).BackColor = buyBackColor
+                    LV_MYARROWS.Items(i).SubItems(2).BackColor = buyBackColor
+                    LV_MYARROWS.Items(i).SubItems(3).BackColor = buyBackColor
+                    LV_MYARROWS.Items(i).SubItems(4).BackColor = buyBackColor
+                    LV_MYARROWS.Items(i).SubItems(5).BackColor = buyBackColor
+                    LV_MYARROWS.Items(i).SubItems(6).BackColor = buyBackColor
+                    LV_MYARROWS.Items(i).SubItems(7).BackColor = buyBackColor
 
-                    LV_MYARROWS.Items(i).SubItems(8).BackColor = myBrush
-                    LV_MYARROWS.Items(i).SubItems(9).BackColor = myBrush
-                    LV_MYARROWS.Items(i).SubItems(10).BackColor = myBrush
-                    LV_MYARROWS.Items(i).SubItems(11).BackColor = myBrush
-                    LV_MYARROWS.Items(i).SubItems(12).BackColor = myBrush
+                    LV_MYARROWS.Items(i).SubItems(8).BackColor = marketBackColor
+                    LV_MYARROWS.Items(i).SubItems(9).BackColor = marketBackColor
+                    LV_MYARROWS.Items(i).SubItems(10).BackColor = marketBackColor
+                    LV_MYARROWS.Items(i).SubItems(11).BackColor = marketBackColor
+                    LV_MYARROWS.Items(i).SubItems(12).BackColor = marketBackColor
 
-                    LV_MYARROWS.Items(i).SubItems(13).BackColor = myBrush3
-                    LV_MYARROWS.Items(i).SubItems(14).BackColor = myBrush3
-                    LV_MYARROWS.Items(i).SubItems(15).BackColor = myBrush3
-                    LV_MYARROWS.Items(i).SubItems(16).BackColor = myBrush3
+                    LV_MYARROWS.Items(i).SubItems(13).BackColor = saleBackColor
+                    LV_MYARROWS.Items(i).SubItems(14).BackColor = saleBackColor
+                    LV_MYARROWS.Items(i).SubItems(15).BackColor = saleBackColor
+                    LV_MYARROWS.Items(i).SubItems(16).BackColor = saleBackColor
                     LV_MYARROWS.Items(i).SubItems(12).Font = New System.Drawing.Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
 
                     ' This parses the formatted profit/loss text back into a number. A profit

@@ -1181,7 +1181,7 @@ Public Class ucAccounts
         If Not lvi Is Nothing Then
             Dim sError As String = ""
             Dim balance As Decimal = 0.0D
-            Dim amount_ As Decimal = Convert.ToDecimal(lvi.SubItems(4).Text)
+            Dim amount As Decimal = Convert.ToDecimal(lvi.SubItems(4).Text)
             Dim trans_id As Integer = Convert.ToInt32(lvi.Text)
             Dim trans_type As String = lvi.SubItems(10).Text
             Dim trans_table As String = lvi.SubItems(11).Text
@@ -1201,7 +1201,7 @@ Public Class ucAccounts
             End If
 
             If trans_type = "1" Then
-                balance = sCUR_Acc_balance - amount_
+                balance = sCUR_Acc_balance - amount
                 If balance < 0 Then
                     Dim r As DialogResult = DialogResult.No
                     sError = "حذف المعامله سوف يجعل الرصيد مكشوف، هل تريد الأستمرار؟"

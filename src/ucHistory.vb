@@ -308,9 +308,7 @@ Public Class ucHistory
                     i = i + 1
                     iSectorCode = dataReader(13)
                 Loop
-                Dim sdisplay As String = ""
-                sdisplay = "جميع الشركات بتاريخ " & strDisDate
-                tp_AllStocks.Text = sdisplay
+                tp_AllStocks.Text = "جميع الشركات بتاريخ " & strDisDate
                 If lv_Arrows.Items.Count > 0 Then
                     lv_Arrows.Focus()
                     ' Index 1 is the first company row, skipping the sector heading at index 0.
@@ -477,10 +475,8 @@ Public Class ucHistory
                 ' The sector layout replaces the company-history columns only when rows exist.
                 ' With no rows, the list keeps its previous columns.
                 OneSectorHeader()
-                Dim sdisplay As String
-                sdisplay = "جميع الشركات بتاريخ " & displayDate(strDate)
                 ' This overwrites the first tab's caption with the picker's date.
-                tp_AllStocks.Text = sdisplay
+                tp_AllStocks.Text = "جميع الشركات بتاريخ " & displayDate(strDate)
                 Do While dataReader.Read
                     If dataReader(13) <> iSectorCode Then
                         to_display(0) = ""

@@ -335,9 +335,9 @@ Partial Public Class ucInvest
                 ' Sale details belong to a previously chosen holding, so they are cleared whenever
                 ' the holdings list is rebuilt.
                 LV_SALES.Items.Clear()
-                Dim ColorBI1 As Color = System.Drawing.Color.SkyBlue
-                Dim ColorSA1 As Color = System.Drawing.Color.LemonChiffon
-                Dim ColorSA2 As Color = System.Drawing.Color.Khaki
+                Dim marketBackColor As Color = System.Drawing.Color.SkyBlue
+                Dim buyBackColor As Color = System.Drawing.Color.LemonChiffon
+                Dim saleBackColor As Color = System.Drawing.Color.Khaki
                 For Each dr As DataRow In table.Rows
 
                     ' Columns are read by position, and the trailing comments name the expected
@@ -375,25 +375,25 @@ Partial Public Class ucInvest
                     ' every colour and font line below depends on it.
                     lv_AllArrows.Items(iRowNumber).UseItemStyleForSubItems = False
 
-                    lv_AllArrows.Items(iRowNumber).SubItems(1).BackColor = ColorSA1 'COM_CODE
-                    lv_AllArrows.Items(iRowNumber).SubItems(2).BackColor = ColorSA1 ' COM_NAME 
-                    lv_AllArrows.Items(iRowNumber).SubItems(3).BackColor = ColorSA1 'BI_QTY
+                    lv_AllArrows.Items(iRowNumber).SubItems(1).BackColor = buyBackColor 'COM_CODE
+                    lv_AllArrows.Items(iRowNumber).SubItems(2).BackColor = buyBackColor ' COM_NAME 
+                    lv_AllArrows.Items(iRowNumber).SubItems(3).BackColor = buyBackColor 'BI_QTY
 
-                    lv_AllArrows.Items(iRowNumber).SubItems(4).BackColor = ColorSA1 'BI_PRICE 
-                    lv_AllArrows.Items(iRowNumber).SubItems(5).BackColor = ColorSA1 'BI_RATE_AMT 
-                    lv_AllArrows.Items(iRowNumber).SubItems(6).BackColor = ColorSA1 'BI_TOTAL 
-                    lv_AllArrows.Items(iRowNumber).SubItems(7).BackColor = ColorSA1 'BI_NET 
+                    lv_AllArrows.Items(iRowNumber).SubItems(4).BackColor = buyBackColor 'BI_PRICE 
+                    lv_AllArrows.Items(iRowNumber).SubItems(5).BackColor = buyBackColor 'BI_RATE_AMT 
+                    lv_AllArrows.Items(iRowNumber).SubItems(6).BackColor = buyBackColor 'BI_TOTAL 
+                    lv_AllArrows.Items(iRowNumber).SubItems(7).BackColor = buyBackColor 'BI_NET 
 
-                    lv_AllArrows.Items(iRowNumber).SubItems(8).BackColor = ColorBI1 'LAST_PRICE
-                    lv_AllArrows.Items(iRowNumber).SubItems(9).BackColor = ColorBI1 'MARKET_VAL 
-                    lv_AllArrows.Items(iRowNumber).SubItems(10).BackColor = ColorBI1 'PROFLOSS_RATE_AMT 
-                    lv_AllArrows.Items(iRowNumber).SubItems(11).BackColor = ColorBI1 'PROFLOSS_RATE
-                    lv_AllArrows.Items(iRowNumber).SubItems(12).BackColor = ColorBI1 'PROFLOSS_AMT 
+                    lv_AllArrows.Items(iRowNumber).SubItems(8).BackColor = marketBackColor 'LAST_PRICE
+                    lv_AllArrows.Items(iRowNumber).SubItems(9).BackColor = marketBackColor 'MARKET_VAL 
+                    lv_AllArrows.Items(iRowNumber).SubItems(10).BackColor = marketBackColor 'PROFLOSS_RATE_AMT 
+                    lv_AllArrows.Items(iRowNumber).SubItems(11).BackColor = marketBackColor 'PROFLOSS_RATE
+                    lv_AllArrows.Items(iRowNumber).SubItems(12).BackColor = marketBackColor 'PROFLOSS_AMT 
 
-                    lv_AllArrows.Items(iRowNumber).SubItems(13).BackColor = ColorSA2 'SAL_QTY 
-                    lv_AllArrows.Items(iRowNumber).SubItems(14).BackColor = ColorSA2 'SAL_AMT 
-                    lv_AllArrows.Items(iRowNumber).SubItems(15).BackColor = ColorSA2 'SAL_RATE_AMT 
-                    lv_AllArrows.Items(iRowNumber).SubItems(16).BackColor = ColorSA2 'SAL_TOTAL 
+                    lv_AllArrows.Items(iRowNumber).SubItems(13).BackColor = saleBackColor 'SAL_QTY 
+                    lv_AllArrows.Items(iRowNumber).SubItems(14).BackColor = saleBackColor 'SAL_AMT 
+                    lv_AllArrows.Items(iRowNumber).SubItems(15).BackColor = saleBackColor 'SAL_RATE_AMT 
+                    lv_AllArrows.Items(iRowNumber).SubItems(16).BackColor = saleBackColor 'SAL_TOTAL 
 
 
                     lv_AllArrows.Items(iRowNumber).SubItems(4).Font = New System.Drawing.Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)

@@ -114,7 +114,7 @@ Partial Public Class ucInvest
         Dim sMyArrows(17) As String
         Dim i As Integer = 0
         Dim ds As DataTable = Nothing
-        Dim dBG, dBG2, dBG20 As Color
+        Dim buyBackColor, marketBackColor, saleBackColor As Color
 
         Try
 
@@ -125,9 +125,9 @@ Partial Public Class ucInvest
                 lv_myArrows.Items.Clear()
                 LV_SALES.Items.Clear()
 
-                dBG2 = Color.SkyBlue
-                dBG = Color.LemonChiffon
-                dBG20 = Color.Khaki
+                marketBackColor = Color.SkyBlue
+                buyBackColor = Color.LemonChiffon
+                saleBackColor = Color.Khaki
 
                 For Each row As DataRow In ds.Rows
                     ' Items 0 to 3 are assigned without FixDBNull, so a DBNull in any of them
@@ -164,24 +164,24 @@ Partial Public Class ucInvest
                     lv_myArrows.Items(i).UseItemStyleForSubItems = False
                     ' There are three color bands per row: buy figures in columns 1 to 7, current
                     ' market figures in 8 to 12, and sale figures in 13 to 16.
-                    lv_myArrows.Items(i).SubItems(1).BackColor = dBG
-                    lv_myArrows.Items(i).SubItems(2).BackColor = dBG
-                    lv_myArrows.Items(i).SubItems(3).BackColor = dBG
-                    lv_myArrows.Items(i).SubItems(4).BackColor = dBG
-                    lv_myArrows.Items(i).SubItems(5).BackColor = dBG
-                    lv_myArrows.Items(i).SubItems(6).BackColor = dBG
-                    lv_myArrows.Items(i).SubItems(7).BackColor = dBG
+                    lv_myArrows.Items(i).SubItems(1).BackColor = buyBackColor
+                    lv_myArrows.Items(i).SubItems(2).BackColor = buyBackColor
+                    lv_myArrows.Items(i).SubItems(3).BackColor = buyBackColor
+                    lv_myArrows.Items(i).SubItems(4).BackColor = buyBackColor
+                    lv_myArrows.Items(i).SubItems(5).BackColor = buyBackColor
+                    lv_myArrows.Items(i).SubItems(6).BackColor = buyBackColor
+                    lv_myArrows.Items(i).SubItems(7).BackColor = buyBackColor
 
-                    lv_myArrows.Items(i).SubItems(8).BackColor = dBG2
-                    lv_myArrows.Items(i).SubItems(9).BackColor = dBG2
-                    lv_myArrows.Items(i).SubItems(10).BackColor = dBG2
-                    lv_myArrows.Items(i).SubItems(11).BackColor = dBG2
-                    lv_myArrows.Items(i).SubItems(12).BackColor = dBG2
+                    lv_myArrows.Items(i).SubItems(8).BackColor = marketBackColor
+                    lv_myArrows.Items(i).SubItems(9).BackColor = marketBackColor
+                    lv_myArrows.Items(i).SubItems(10).BackColor = marketBackColor
+                    lv_myArrows.Items(i).SubItems(11).BackColor = marketBackColor
+                    lv_myArrows.Items(i).SubItems(12).BackColor = marketBackColor
 
-                    lv_myArrows.Items(i).SubItems(13).BackColor = dBG20
-                    lv_myArrows.Items(i).SubItems(14).BackColor = dBG20
-                    lv_myArrows.Items(i).SubItems(15).BackColor = dBG20
-                    lv_myArrows.Items(i).SubItems(16).BackColor = dBG20
+                    lv_myArrows.Items(i).SubItems(13).BackColor = saleBackColor
+                    lv_myArrows.Items(i).SubItems(14).BackColor = saleBackColor
+                    lv_myArrows.Items(i).SubItems(15).BackColor = saleBackColor
+                    lv_myArrows.Items(i).SubItems(16).BackColor = saleBackColor
 
                     lv_myArrows.Items(i).SubItems(4).Font = New Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
                     lv_myArrows.Items(i).SubItems(8).Font = New Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
