@@ -12,19 +12,19 @@ Public Class FDeleteData
     Private Sub doDelete()
 
         ' There is no WHERE clause, so every row in the table is removed.
-        Dim sql As String = " DELETE FROM T_XSALINFO "
+        Dim sqlSale As String = " DELETE FROM T_XSALINFO "
 
-        Dim sql2 As String = " DELETE FROM T_XBUYINFO "
+        Dim sqlBuy As String = " DELETE FROM T_XBUYINFO "
 
-        Dim sql4 As String = " DELETE FROM T_TRANS "
+        Dim sqlTrans As String = " DELETE FROM T_TRANS "
 
-        Dim sql5 As String = " DELETE FROM T_INV_ACCOUNT "
+        Dim sqlAccounts As String = " DELETE FROM T_INV_ACCOUNT "
 
         Dim db As New db("")
         Try
 
             If chkSale.Checked Then
-                db.ExecuteStatement(sql)
+                db.ExecuteStatement(sqlSale)
             End If
 
         Catch ex As Exception
@@ -33,7 +33,7 @@ Public Class FDeleteData
         Try
 
             If chkBuy.Checked Then
-                db.ExecuteStatement(sql2)
+                db.ExecuteStatement(sqlBuy)
 
             End If
 
@@ -45,7 +45,7 @@ Public Class FDeleteData
         Try
 
             If chkTrans.Checked Then
-                db.ExecuteStatement(sql4)
+                db.ExecuteStatement(sqlTrans)
 
             End If
 
@@ -57,7 +57,7 @@ Public Class FDeleteData
         Try
 
             If chkAccounts.Checked Then
-                db.ExecuteStatement(sql5)
+                db.ExecuteStatement(sqlAccounts)
 
             End If
 

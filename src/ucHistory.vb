@@ -1,7 +1,7 @@
 Public Class ucHistory
     ''' <summary>
-    ''' Column ordinals of the price views. The reader calls below use the raw numbers, so any
-    ''' change to the view's column order must be mirrored there.
+    ''' Column ordinals of the price views, so any change to the views' column order must be
+    ''' mirrored here.
     ''' </summary>
     Private Enum VDAY
         PRC_DATE = 0
@@ -242,7 +242,7 @@ Public Class ucHistory
                     If row = 1 Then
                         ' The tab caption shows the date taken from PRC_DATE in the data, not the
                         ' picker's value.
-                        strDisDate = displayDate(dataReader(0))
+                        strDisDate = displayDate(dataReader(VDAY.PRC_DATE))
                         row = row + 1
                     Else
                         row = row + 1
@@ -251,12 +251,12 @@ Public Class ucHistory
                     ' from the previous row's value. Rows therefore need to arrive grouped by
                     ' sector, or a sector heading repeats. Because iSectorCode starts at 0, the
                     ' first row gets a heading unless its sector value is 0.
-                    If dataReader(13) <> iSectorCode Then
+                    If dataReader(VDAY.COMP_SEC_SEQ) <> iSectorCode Then
                         ' An empty code in column 0 marks a sector heading.
                         ' tab_history_SelectedIndexChanged relies on this to tell sectors from
                         ' companies.
                         to_display(0) = ""
-                        to_display(1) = dataReader(2)
+                        to_display(1) = dataReader(VDAY.SEC_NAME)
                         to_display(2) = ""
                         to_display(3) = ""
                         to_display(4) = ""
@@ -283,16 +283,16 @@ Public Class ucHistory
                         lv_Arrows.Items(i).SubItems(1).ForeColor = Color.DarkBlue
                         i = i + 1
                     End If
-                    to_display(0) = dataReader(1)
-                    to_display(1) = dataReader(3)
-                    to_display(2) = FormatMoney(dataReader(4))
-                    to_display(3) = FormatMoney(dataReader(5))
-                    to_display(4) = dataReader(6)
-                    to_display(5) = dataReader(7)
-                    to_display(6) = dataReader(8)
-                    to_display(7) = FormatMoney(dataReader(9))
-                    to_display(8) = FormatMoney(dataReader(10))
-                    to_display(9) = FormatMoney(dataReader(11))
+                    to_display(0) = dataReader(VDAY.PRC_COMP_CODE)
+                    to_display(1) = dataReader(VDAY.COMP_NAME)
+                    to_display(2) = FormatMoney(dataReader(VDAY.PRC_LAST))
+                    to_display(3) = FormatMoney(dataReader(VDAY.PRC_CHNG_AMT))
+                    to_display(4) = dataReader(VDAY.PRC_CHNG_RATE)
+                    to_display(5) = dataReader(VDAY.PRC_TRAN_TOTAL)
+                    to_display(6) = dataReader(VDAY.PRC_TRAN_ALLTOTAL)
+                    to_display(7) = FormatMoney(dataReader(VDAY.PRC_START))
+                    to_display(8) = FormatMoney(dataReader(VDAY.PRC_MAX))
+                    to_display(9) = FormatMoney(dataReader(VDAY.PRC_MIN))
 
                     lv_Arrows.Items.Add(New ListViewItem(to_display))
 
@@ -306,7 +306,7 @@ Public Class ucHistory
                     End If
 
                     i = i + 1
-                    iSectorCode = dataReader(13)
+                    iSectorCode = dataReader(VDAY.COMP_SEC_SEQ)
                 Loop
                 tp_AllStocks.Text = "جميع الشركات بتاريخ " & strDisDate
                 If lv_Arrows.Items.Count > 0 Then
@@ -391,17 +391,17 @@ Public Class ucHistory
             If reader.HasRows Then
 
                 Do While reader.Read
-                    items(0) = displayDate(reader(0))
-                    items(1) = FormatMoney(reader(4))
-                    items(2) = FormatMoney(reader(9))
-                    items(3) = FormatMoney(reader(10))
-                    items(4) = FormatMoney(reader(11))
-                    items(5) = FormatMoney(reader(5))
-                    items(6) = reader(6)
-                    items(7) = reader(8)
+                    items(0) = displayDate(reader(VDAY.PRC_DATE))
+                    items(1) = FormatMoney(reader(VDAY.PRC_LAST))
+                    items(2) = FormatMoney(reader(VDAY.PRC_START))
+                    items(3) = FormatMoney(reader(VDAY.PRC_MAX))
+                    items(4) = FormatMoney(reader(VDAY.PRC_MIN))
+                    items(5) = FormatMoney(reader(VDAY.PRC_CHNG_AMT))
+                    items(6) = reader(VDAY.PRC_CHNG_RATE)
+                    items(7) = reader(VDAY.PRC_TRAN_ALLTOTAL)
                     ' The value column is always filled with "0" here.
                     items(8) = "0"
-                    items(9) = reader(7)
+                    items(9) = reader(VDAY.PRC_TRAN_TOTAL)
 
                     ' The signal compares the midpoint of the high (items 3) and low (items 4)
                     ' with the close (items 1). If the midpoint is above the close, the row reads
@@ -478,9 +478,9 @@ Public Class ucHistory
                 ' This overwrites the first tab's caption with the picker's date.
                 tp_AllStocks.Text = "جميع الشركات بتاريخ " & displayDate(strDate)
                 Do While dataReader.Read
-                    If dataReader(13) <> iSectorCode Then
+                    If dataReader(VDAY.COMP_SEC_SEQ) <> iSectorCode Then
                         to_display(0) = ""
-                        to_display(1) = dataReader(2)
+                        to_display(1) = dataReader(VDAY.SEC_NAME)
                         to_display(2) = ""
                         to_display(3) = ""
                         to_display(4) = ""
@@ -508,16 +508,16 @@ Public Class ucHistory
                         lv_Company.Items(i).SubItems(1).ForeColor = Color.DarkBlue
                         i = i + 1
                     End If
-                    to_display(0) = dataReader(1)
-                    to_display(1) = dataReader(3)
-                    to_display(2) = FormatMoney(dataReader(4))
-                    to_display(3) = (FormatMoney(dataReader(5)))
-                    to_display(4) = dataReader(6)
-                    to_display(5) = dataReader(7)
-                    to_display(6) = dataReader(8)
-                    to_display(7) = FormatMoney(dataReader(9))
-                    to_display(8) = FormatMoney(dataReader(10))
-                    to_display(9) = FormatMoney(dataReader(11))
+                    to_display(0) = dataReader(VDAY.PRC_COMP_CODE)
+                    to_display(1) = dataReader(VDAY.COMP_NAME)
+                    to_display(2) = FormatMoney(dataReader(VDAY.PRC_LAST))
+                    to_display(3) = (FormatMoney(dataReader(VDAY.PRC_CHNG_AMT)))
+                    to_display(4) = dataReader(VDAY.PRC_CHNG_RATE)
+                    to_display(5) = dataReader(VDAY.PRC_TRAN_TOTAL)
+                    to_display(6) = dataReader(VDAY.PRC_TRAN_ALLTOTAL)
+                    to_display(7) = FormatMoney(dataReader(VDAY.PRC_START))
+                    to_display(8) = FormatMoney(dataReader(VDAY.PRC_MAX))
+                    to_display(9) = FormatMoney(dataReader(VDAY.PRC_MIN))
                     lv_Company.Items.Add(New ListViewItem(to_display))
 
                     If to_display(3) < 0 Then
@@ -527,7 +527,7 @@ Public Class ucHistory
                     ElseIf to_display(3) = 0 Then
                     End If
                     i = i + 1
-                    iSectorCode = dataReader(13)
+                    iSectorCode = dataReader(VDAY.COMP_SEC_SEQ)
                 Loop
                 If lv_Company.Items.Count > 0 Then
                     lv_Company.Focus()

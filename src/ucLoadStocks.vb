@@ -868,7 +868,7 @@ Public Class ucLoadStocks
                     strLine += CDec(lv_Arrows.Items(i).SubItems(9).Text).ToString("###0.00;(###0.00);#0.00") & ","
 
                     ' CLOSE
-                    strLine += CDec(lv_Arrows.Items(i).SubItems(2).Text).ToString("###0.00;(###0.00);#0.00") & ","
+                    strLine += CDec(lv_Arrows.Items(i).SubItems(Arrow.CPrice).Text).ToString("###0.00;(###0.00);#0.00") & ","
 
                     ' VOL
                     strLine += CDec(lv_Arrows.Items(i).SubItems(6).Text).ToString("###0;(###0);#0")
@@ -1034,7 +1034,7 @@ Public Class ucLoadStocks
                 strLine = lv_Arrows.Items(i).Text
                 If strLine.Length > 0 Then
                     ' Existence is decided by company name; checkCompany matches on COMP_NAME.
-                    strVal = lv_Arrows.Items(i).SubItems(1).Text ' get the COMPANY NAME VALUE
+                    strVal = lv_Arrows.Items(i).SubItems(Arrow.CName).Text ' get the COMPANY NAME VALUE
 
                     ' CHECK IF THE COMPANY EXIST OR NOT.
                     If checkCompany(strVal) = False Then
@@ -1063,7 +1063,7 @@ Public Class ucLoadStocks
                         dbComm.CommandText = strSQL
                         dbComm.Parameters.Clear()
                         dbComm.Parameters.AddWithValue("@COMP_CODE", strLine)
-                        dbComm.Parameters.AddWithValue("@COMP_NAME", lv_Arrows.Items(i).SubItems(1).Text)
+                        dbComm.Parameters.AddWithValue("@COMP_NAME", lv_Arrows.Items(i).SubItems(Arrow.CName).Text)
 
                         iRchk = dbComm.ExecuteNonQuery()
 
@@ -1205,12 +1205,12 @@ Public Class ucLoadStocks
                 If strLine.Length > 0 Then
 
                     '1: GET THE COMPANT CODE
-                    strVal = lv_Arrows.Items(i).SubItems(1).Text ' get the COMPANY NAME VALUE
+                    strVal = lv_Arrows.Items(i).SubItems(Arrow.CName).Text ' get the COMPANY NAME VALUE
 
-                    strComp_Code = lv_Arrows.Items(i).SubItems(0).Text
+                    strComp_Code = lv_Arrows.Items(i).SubItems(Arrow.CKey).Text
                     ' A company row whose cells do not convert with CDec or CDbl ends the loop at
                     ' that row through the catch.
-                    strLast = CDec(lv_Arrows.Items(i).SubItems(2).Text).ToString("###0.00;(###0.00);#0.00")
+                    strLast = CDec(lv_Arrows.Items(i).SubItems(Arrow.CPrice).Text).ToString("###0.00;(###0.00);#0.00")
                     strChName = CDec(lv_Arrows.Items(i).SubItems(3).Text).ToString("###0.00;(###0.00);#0.00")
                     strChRate = CDec(lv_Arrows.Items(i).SubItems(4).Text).ToString("###0.00;(###0.00);#0.00")
                     strTrTotal = (CDbl(lv_Arrows.Items(i).SubItems(5).Text)).ToString("###0;(###0);#0")
