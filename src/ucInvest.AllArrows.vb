@@ -340,32 +340,32 @@ Partial Public Class ucInvest
                 Dim saleBackColor As Color = System.Drawing.Color.Khaki
                 For Each dr As DataRow In table.Rows
 
-                    ' Columns are read by position, and the trailing comments name the expected
-                    ' column. If the column order of the table returned by getAllMYARROWS changes,
-                    ' every later field shifts.
+                    ' Columns are read by the positions that clsQ_MYARROWS.CNames names. If the
+                    ' column order of the table returned by getAllMYARROWS changes, every later
+                    ' field shifts.
                     field(0) = CStr(dr("BI_BUY_SEQ"))
-                    field(1) = CStr(dr(3)) 'COM_CODE
-                    field(2) = CStr(dr(19)) 'COM_NAME 
-                    field(3) = CStr(dr(18)) 'BI_QTY
+                    field(1) = CStr(dr(clsQ_MYARROWS.CNames.BI_BUY_COMP_CD))
+                    field(2) = CStr(dr(clsQ_MYARROWS.CNames.CI_COMP_NAME))
+                    field(3) = CStr(dr(clsQ_MYARROWS.CNames.CI_INHAND_QTY))
 
 
-                    field(4) = FormatMoney(CStr(dr(5)))  'BI_PRICE 
-                    field(5) = FormatMoney(CStr(dr(12))) 'BI_RATE_AMT 
-                    field(6) = FormatMoney(CStr(dr(11))) 'BI_TOTAL 
-                    field(7) = FormatMoney(CStr(dr(13))) 'BI_NET 
+                    field(4) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.BI_BUY_PRICE)))
+                    field(5) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.CUR_BUY_RATE_AMT)))
+                    field(6) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.CUR_BUY_AMT)))
+                    field(7) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.CUR_BUY_TOTAL)))
 
-                    field(8) = FormatMoney(CStr(dr(20))) 'LAST_PRICE
-                    field(9) = FormatMoney(CStr(dr(22))) 'MARKET_VAL 
-                    field(10) = FormatMoney(CStr(dr(21))) 'PROFLOSS_RATE_AMT 
+                    field(8) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.CI_PRC_LAST)))
+                    field(9) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.CI_MARKET_PRICE)))
+                    field(10) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.CI_MARKET_PRICE_COMISSION)))
                     ' Example: 12.5 shows as "12.50%", -3 shows as "-3.00%", and 1234.5 shows as
                     ' "1,234.50%".
-                    field(11) = Convert.ToDecimal(dr(24)).ToString("#,#0.00;-#,#0.00") & "%" 'PROFLOSS_RATE
-                    field(12) = FormatMoney(CStr(dr(23))) 'PROFLOSS_AMT 
+                    field(11) = Convert.ToDecimal(dr(clsQ_MYARROWS.CNames.CI_PROFIT_LOSS_PCT)).ToString("#,#0.00;-#,#0.00") & "%"
+                    field(12) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.CI_PROFIT_LOSS)))
 
-                    field(13) = db.FixDBNull(dr(14), "") 'SAL_QTY 
-                    field(14) = FormatMoney(CStr(dr(15))) 'SAL_AMT 
-                    field(15) = FormatMoney(CStr(dr(16))) 'SAL_RATE_AMT 
-                    field(16) = FormatMoney(CStr(dr(17))) 'SAL_TOTAL 
+                    field(13) = db.FixDBNull(dr(clsQ_MYARROWS.CNames.SI_SAL2_QTY), "")
+                    field(14) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.SI_SAL2_AMT)))
+                    field(15) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.SI_SAL2_RATE_AMT)))
+                    field(16) = FormatMoney(CStr(dr(clsQ_MYARROWS.CNames.SI_SAL2_TOTAL)))
 
                     ' iRowNumber must equal the index of the item just added. That holds only
                     ' because the list is cleared before the loop and each row adds exactly one

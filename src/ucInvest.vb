@@ -133,29 +133,30 @@ Partial Public Class ucInvest
                     ' Items 0 to 3 are assigned without FixDBNull, so a DBNull in any of them
                     ' throws and ends the loop in the Catch.
                     sMyArrows(0) = row("BI_BUY_SEQ")
-                    ' Columns after BI_BUY_SEQ are read by position, so adding, removing or
-                    ' reordering columns in the table from getAllMYARROWS silently shifts every
-                    ' value below into the wrong list column.
-                    sMyArrows(1) = row.Item(3)      'COMP_SYMBOL
-                    sMyArrows(2) = row.Item(19)  'TICK_NAME
-                    sMyArrows(3) = row.Item(18)  'inhand_qty
+                    ' Columns after BI_BUY_SEQ are read by the positions that
+                    ' clsQ_MYARROWS.CNames names, so adding, removing or reordering columns in the
+                    ' table from getAllMYARROWS silently shifts every value below into the wrong
+                    ' list column.
+                    sMyArrows(1) = row.Item(clsQ_MYARROWS.CNames.BI_BUY_COMP_CD)
+                    sMyArrows(2) = row.Item(clsQ_MYARROWS.CNames.CI_COMP_NAME)
+                    sMyArrows(3) = row.Item(clsQ_MYARROWS.CNames.CI_INHAND_QTY)
 
-                    sMyArrows(4) = FormatMoney(row.Item(5))     'buy_price
-                    sMyArrows(5) = FormatMoney(row.Item(12))     'buy_comm
-                    sMyArrows(6) = FormatMoney(row.Item(11))     'buy_amt
-                    sMyArrows(7) = FormatMoney(row.Item(13))     'buy_total
-                    sMyArrows(8) = FormatMoney(row.Item(20))     'prc_last
-                    sMyArrows(9) = FormatMoney(row.Item(22))     'mkt_value
-                    sMyArrows(10) = FormatMoney(row.Item(21))     'cur_comm
+                    sMyArrows(4) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.BI_BUY_PRICE))
+                    sMyArrows(5) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.CUR_BUY_RATE_AMT))
+                    sMyArrows(6) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.CUR_BUY_AMT))
+                    sMyArrows(7) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.CUR_BUY_TOTAL))
+                    sMyArrows(8) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.CI_PRC_LAST))
+                    sMyArrows(9) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.CI_MARKET_PRICE))
+                    sMyArrows(10) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.CI_MARKET_PRICE_COMISSION))
                     ' The negative section carries its own minus sign. For example 12.5 gives
                     ' "12.50%", -3 gives "-3.00%" and 1234.5 gives "1,234.50%". Convert.ToDecimal
                     ' throws on DBNull, which also ends in the Catch.
-                    sMyArrows(11) = Convert.ToDecimal(row.Item(24)).ToString("#,#0.00;-#,#0.00") & "%"
-                    sMyArrows(12) = FormatMoney(row.Item(23))     'prft_lss_rate
-                    sMyArrows(13) = db.FixDBNull(row.Item(14), "")     'sal_qty
-                    sMyArrows(14) = FormatMoney(row.Item(15))     'sal_price
-                    sMyArrows(15) = FormatMoney(row.Item(16))     'sal_comm
-                    sMyArrows(16) = FormatMoney(row.Item(17))     'sal_total
+                    sMyArrows(11) = Convert.ToDecimal(row.Item(clsQ_MYARROWS.CNames.CI_PROFIT_LOSS_PCT)).ToString("#,#0.00;-#,#0.00") & "%"
+                    sMyArrows(12) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.CI_PROFIT_LOSS))
+                    sMyArrows(13) = db.FixDBNull(row.Item(clsQ_MYARROWS.CNames.SI_SAL2_QTY), "")
+                    sMyArrows(14) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.SI_SAL2_AMT))
+                    sMyArrows(15) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.SI_SAL2_RATE_AMT))
+                    sMyArrows(16) = FormatMoney(row.Item(clsQ_MYARROWS.CNames.SI_SAL2_TOTAL))
 
                     lv_myArrows.Items.Add(New ListViewItem(sMyArrows))
 
