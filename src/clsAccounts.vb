@@ -44,7 +44,7 @@ Public Class clsAccounts
     End Sub
 
     Private Sub calcInvestTotal(Optional ByVal sAccount As String = "")
-        Dim sSQL As String = "", iResult As Decimal = 0, oResult As Object = Nothing
+        Dim sSQL As String = "", oResult As Object = Nothing
         ' "0" means no specific account, the same as empty: the totals cover all active accounts.
         If (sAccount.Equals("0")) Then sAccount = String.Empty
 
@@ -72,7 +72,7 @@ Public Class clsAccounts
         End Try
     End Sub
     Private Sub calcPurchasePower(Optional ByVal sAccount As String = "")
-        Dim sSQL As String = "", iResult As Decimal = 0, oResult As Object = Nothing
+        Dim sSQL As String = "", oResult As Object = Nothing
         If (sAccount.Equals("0")) Then sAccount = String.Empty
 
         If (Not String.IsNullOrEmpty(sAccount)) Then
@@ -103,7 +103,7 @@ Public Class clsAccounts
         End Try
     End Sub
     Private Sub calcProfitAmount(Optional ByVal sAccount As String = "")
-        Dim sSQL As String = "", iResult As Decimal = 0, oResult As Object = Nothing
+        Dim sSQL As String = "", oResult As Object = Nothing
         If (sAccount.Equals("0")) Then sAccount = String.Empty
 
         If (String.IsNullOrEmpty(sAccount)) Then
@@ -128,7 +128,7 @@ Public Class clsAccounts
         End Try
     End Sub
     Private Sub calcProfitPCT(Optional ByVal sAccount As String = "")
-        Dim sSQL As String = "", iResult As Decimal = 0, oResult As Object = Nothing
+        Dim sSQL As String = "", oResult As Object = Nothing
         If (sAccount.Equals("0")) Then sAccount = String.Empty
 
         If (String.IsNullOrEmpty(sAccount)) Then

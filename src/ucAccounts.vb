@@ -3,8 +3,8 @@ Public Class ucAccounts
     '....................................................
     '....................................................
     Private sCUR_Acc_Number As String = ""
-    Private sCUR_Inv_balance As Double = 0.0
-    Private sCUR_Acc_balance As Double = 0.0
+    Private dCUR_Inv_balance As Double = 0.0
+    Private dCUR_Acc_balance As Double = 0.0
     Private sCUR_Acc_Type As String = ""
     Private sTrans_date As String = ""
     Private sTrans_amount As String = ""
@@ -485,8 +485,8 @@ Public Class ucAccounts
         Dim lvi As ListViewItem = getSelectedItem(LV_ACCOUNTS)
         If Not lvi Is Nothing Then
             sCUR_Acc_Number = lvi.Text
-            sCUR_Acc_balance = lvi.SubItems(4).Text
-            sCUR_Inv_balance = lvi.SubItems(5).Text
+            dCUR_Acc_balance = lvi.SubItems(4).Text
+            dCUR_Inv_balance = lvi.SubItems(5).Text
             sCUR_Acc_Type = lvi.SubItems(6).Text
             ddlt_From.SelectedValue = sCUR_Acc_Number
             EnableControls("D", False)
@@ -923,7 +923,7 @@ Public Class ucAccounts
         If sTrans = "W" Or sTrans = "T" Then
 
             'check avaliable balance if amount is < avaliable balance
-            If Convert.ToDecimal(sTrans_amount) > Convert.ToDecimal(sCUR_Acc_balance) Then
+            If Convert.ToDecimal(sTrans_amount) > Convert.ToDecimal(dCUR_Acc_balance) Then
                 sMessage = "مبلغ السحب أكبر من الرصيد المتوفر في الحساب  ... الرجاء ادخال مبلغ أقل من الرصيد ..."
                 displayError(sMessage, "")
                 If sTrans.Equals("D") Then
@@ -1201,7 +1201,7 @@ Public Class ucAccounts
             End If
 
             If trans_type = "1" Then
-                balance = sCUR_Acc_balance - amount
+                balance = dCUR_Acc_balance - amount
                 If balance < 0 Then
                     Dim r As DialogResult = DialogResult.No
                     sError = "حذف المعامله سوف يجعل الرصيد مكشوف، هل تريد الأستمرار؟"
